@@ -301,7 +301,7 @@ Module DataFiles
         Dim realmName As String = Form1.RealmSelect.Text
         realmName = Replace(realmName, " ", "_")
         'Check if we have a file, if we do then replace.
-        Dim charSaveFile As String = "Data\Characters\" & charName & "-" & realmName & ".char"
+        Dim charSaveFile As String = "Data/Characters/" & charName & "-" & realmName & ".char"
 
         tempString = ""
 
@@ -531,8 +531,8 @@ Module DataFiles
             If Not Directory.Exists("Data") Then
                 Directory.CreateDirectory("Data")
             End If
-            If Not Directory.Exists("Data\Characters") Then
-                Directory.CreateDirectory("Data\Characters")
+            If Not Directory.Exists("Data/Characters") Then
+                Directory.CreateDirectory("Data/Characters")
             End If
         Catch exP As Exception
             MessageBox.Show("Unable to create Data directories: " & exP.Message)
@@ -546,9 +546,9 @@ Module DataFiles
     Public Sub loadGearData()
         Try
             'Load item database.
-            If File.Exists("Data\gear.data") Then
+            If File.Exists("Data/gear.data") Then
                 Dim lineChecker() As String
-                For Each strParts As String In File.ReadAllLines("Data\gear.data")
+                For Each strParts As String In File.ReadAllLines("Data/gear.data")
                     lineChecker = Split(strParts, ";")
                     ' UBound > 0 only guarantees two fields, but index 2 is read below. A line
                     ' missing the name field throws, and the outer Catch then stops the rest of
@@ -664,8 +664,8 @@ Module DataFiles
         Try
 
             'Load enchant database.
-            If File.Exists("Data\enchants.data") Then
-                For Each strParts As String In File.ReadAllLines("Data\enchants.data")
+            If File.Exists("Data/enchants.data") Then
+                For Each strParts As String In File.ReadAllLines("Data/enchants.data")
                     Dim lineChecker() As String = Split(strParts, ";")
                     If UBound(lineChecker) > 0 Then
                         ' Field 0 is the id and field 1 the name. Both must be unique, because a
@@ -685,8 +685,8 @@ Module DataFiles
         Try
 
             'Add available gems to the list.
-            If File.Exists("Data\gem.data") Then
-                For Each strParts As String In File.ReadAllLines("Data\gem.data")
+            If File.Exists("Data/gem.data") Then
+                For Each strParts As String In File.ReadAllLines("Data/gem.data")
                     Dim lineChecker() As String = Split(strParts, ";")
                     ' Index 2 is read below although only two fields are guaranteed. A short line
                     ' throws and ends the load.
@@ -718,8 +718,8 @@ Module DataFiles
     Public Sub loadSocketBonusData()
         Try
             'Load socket bonus database.
-            If File.Exists("Data\socketbonus.data") Then
-                For Each strParts As String In File.ReadAllLines("Data\socketbonus.data")
+            If File.Exists("Data/socketbonus.data") Then
+                For Each strParts As String In File.ReadAllLines("Data/socketbonus.data")
                     Dim lineChecker() As String = Split(strParts, ";")
                     If UBound(lineChecker) > 0 Then
                         ' Ids must be unique, because a repeated id throws and stops the remaining

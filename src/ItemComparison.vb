@@ -25,6 +25,8 @@ Public Class ItemComparison
             doModelRun()
             ' Every row's DPS is relative to this baseline from the current gear.
             Dim CurrentDPS As Integer = parseTenResults()
+            ' Emptied so that each candidate's run is read from index 0, as the loop below does.
+            rawDamage.Clear()
             Dim slotHash As New Hashtable
             Dim CurrentItemInfo As DictionaryEntry
             slotHash = getHashTable()

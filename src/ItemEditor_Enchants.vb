@@ -42,7 +42,7 @@ Public Class ItemEditor_Enchants
 
             ' False overwrites the file, which is rebuilt entirely from EnchantHash_Name. The
             ' relative path depends on the working directory.
-            Dim f As New IO.StreamWriter("data\enchants.data", False)
+            Dim f As New IO.StreamWriter("Data/enchants.data", False)
             Dim enchantEnum As IDictionaryEnumerator = Variables.EnchantHash_Name.GetEnumerator
             Dim enchant As Object
             While enchantEnum.MoveNext
@@ -67,7 +67,7 @@ Public Class ItemEditor_Enchants
             Variables.EnchantHash_Name.Remove(Split(EnchantComboBox.Text, " ; ")(0))
             Variables.EnchantHash_Id.Remove(IDTextBox.Text)
 
-            Dim f As New IO.StreamWriter("data\enchants.data", False)
+            Dim f As New IO.StreamWriter("Data/enchants.data", False)
             Dim enchantEnum As IDictionaryEnumerator = Variables.EnchantHash_Name.GetEnumerator
             Dim enchant As Object
             While enchantEnum.MoveNext

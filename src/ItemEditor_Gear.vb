@@ -83,7 +83,7 @@ Public Class ItemEditor_Gear
 
             ' False overwrites the whole file. It is rebuilt from the name table alone, one record
             ' per line.
-            Dim fileWriter As New StreamWriter("data\gear.data", False)
+            Dim fileWriter As New StreamWriter("Data/gear.data", False)
             Dim activeItem
             For Each activeItem In AllItemsArray_Name
                 fileWriter.WriteLine(activeItem.value)
@@ -103,7 +103,7 @@ Public Class ItemEditor_Gear
                 AllItemsArray_Name.Remove(ItemComboBox.Text)
                 ' Removed by both name and ID so the two tables keep the same items.
                 AllItemsArray_Id.Remove(IDTextBox.Text)
-                Dim fileWriter As New StreamWriter("data\gear.data", False)
+                Dim fileWriter As New StreamWriter("Data/gear.data", False)
                 Dim activeItem
                 For Each activeItem In AllItemsArray_Name
                     fileWriter.WriteLine(activeItem.value)

@@ -44,7 +44,7 @@ Public Class ItemEditor_Gems
 
             ' The whole file is rewritten from GemHash_Name alone, in that table's enumeration
             ' order.
-            Dim sw2 As New IO.StreamWriter("data\gem.data", False)
+            Dim sw2 As New IO.StreamWriter("Data/gem.data", False)
             For Each s In GemHash_Name
                 sw2.WriteLine(s.value)
             Next
@@ -62,7 +62,7 @@ Public Class ItemEditor_Gems
 
 
             ' Removal happens in memory first, then the file is rebuilt from what remains.
-            Dim sw2 As New IO.StreamWriter("data\gem.data", False)
+            Dim sw2 As New IO.StreamWriter("Data/gem.data", False)
             For Each s In GemHash_Name
                 sw2.WriteLine(s.value)
             Next

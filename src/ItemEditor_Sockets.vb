@@ -52,7 +52,7 @@ Public Class ItemEditor_Sockets
 
             ' False overwrites the whole file. The relative path resolves against the working
             ' directory.
-            SocketFile = New StreamWriter("data\socketbonus.data", False)
+            SocketFile = New StreamWriter("Data/socketbonus.data", False)
             For Each Entry As Object In SocketBonus_Id
                 If Entry.value <> "" Then
                     SocketFile.WriteLine(Entry.value)
@@ -76,7 +76,7 @@ Public Class ItemEditor_Sockets
             SocketBonus_Name.Remove(SocketCombo.Text)
             SocketBonus_Id.Remove(IDTextBox.Text)
 
-            SocketFile = New StreamWriter("data\socketbonus.data", False)
+            SocketFile = New StreamWriter("Data/socketbonus.data", False)
             ' This pass writes every value from SocketBonus_Name, including empty ones.
             For Each Entry As Object In SocketBonus_Name
                 SocketFile.WriteLine(Entry.value)
