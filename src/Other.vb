@@ -495,10 +495,10 @@ Public Module Other
                 LBDamage = LBDamage + CurLB
                 casts(0) += 1
             End If
-            ' The run ends once another Lightning Bolt would overrun the fight. The leftover
-            ' seconds count as idle time, and the clock is pinned to the fight length, so field 0
-            ' then equals field 3.
-            If LBDamage + CurLB > FightLengthS Then
+            ' The run ends once another Lightning Bolt would reach or overrun the end of the fight.
+            ' The leftover seconds count as idle time, and the clock is pinned to the fight length,
+            ' so field 0 then equals field 3.
+            If LBDamage + CurLB >= FightLengthS Then
                 TotalLatency += (FightLengthS - LBDamage)
                 LBDamage = FightLengthS
                 Exit While
