@@ -44,40 +44,31 @@ Namespace My
             End Get
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("http://www.wowarmory.com/")>  _
-        Public Property ArmoryUS() As String
+        Public ReadOnly Property ArmoryUS() As String
             Get
                 Return CType(Me("ArmoryUS"),String)
             End Get
-            Set
-                Me("ArmoryUS") = value
-            End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("http://eu.wowarmory.com/")>  _
-        Public Property ArmoryEU() As String
+        Public ReadOnly Property ArmoryEU() As String
             Get
                 Return CType(Me("ArmoryEU"),String)
             End Get
-            Set
-                Me("ArmoryEU") = value
-            End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("http://www.wowhead.com/")>  _
-        Public Property ItemDatabase() As String
+        Public ReadOnly Property ItemDatabase() As String
             Get
                 Return CType(Me("ItemDatabase"),String)
             End Get
-            Set
-                Me("ItemDatabase") = value
-            End Set
         End Property
     End Class
 End Namespace

@@ -25,8 +25,8 @@ Friend Module Harness
         resetModules()
         Messages.Clear()
         If stubListener Is Nothing Then stubListener = Global.Stub.StubServer.Start(stubPort)
-        Global.Elemental.My.Settings.ArmoryUS = "http://127.0.0.1:" & stubPort & "/"
-        Global.Elemental.My.Settings.ItemDatabase = "http://127.0.0.1:" & stubPort & "/"
+        Global.Elemental.My.Settings("ArmoryUS") = "http://127.0.0.1:" & stubPort & "/"
+        Global.Elemental.My.Settings("ItemDatabase") = "http://127.0.0.1:" & stubPort & "/"
 
         Dim shipped As String = Path.Combine(Path.GetDirectoryName(GetType(Form1).Assembly.Location), "Data")
         Dim folder As String = Path.Combine(Path.GetTempPath(), "elemental-tests", Guid.NewGuid.ToString("N"))
