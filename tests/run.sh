@@ -6,8 +6,10 @@ set -u
 cd "$(dirname "$0")/.." || exit 2
 dotnet build tests/Elemental.Tests/Elemental.Tests.vbproj -nologo -v q || exit 1
 if [ -z "${DISPLAY:-}" ]; then
-  Xvfb :97 -screen 0 1280x1024x24 >/dev/null 2>&1 &
-  export DISPLAY=:97
+  display=97
+  while [ -e "/tmp/.X$display-lock" ]; do display=$((display + 1)); done
+  Xvfb ":$display" -screen 0 1280x1024x24 >/dev/null 2>&1 &
+  export DISPLAY=":$display"
   sleep 2
 fi
 packages=$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')
