@@ -170,12 +170,12 @@ Public Module Armory
     End Function
 
     ''' <summary>
-    ''' jsonEquip holds "key":value pairs; a key that is absent counts as 0.
+    ''' jsonEquip holds "key":value pairs; a key that is absent gives absent, "0" unless the caller names another.
     ''' </summary>
-    Private Function equipValue(ByVal item As XmlElement, ByVal key As String) As String
+    Private Function equipValue(ByVal item As XmlElement, ByVal key As String, Optional ByVal absent As String = "0") As String
         Dim found As Match = Regex.Match(item("jsonEquip").InnerText, """" & key & """:(-?\d+)")
         If found.Success Then Return found.Groups(1).Value
-        Return "0"
+        Return absent
     End Function
 
     ''' <summary>
@@ -188,7 +188,7 @@ Public Module Armory
         Dim name As String = item("name").InnerText
         Dim bonusId As String = equipValue(item, "socketbonus")
         Dim record As String = CType(item("inventorySlot"), XmlElement).GetAttribute("id") & ";" & id & ";" & name & ";" & equipValue(item, "armor") & ";0;" & _
-            equipValue(item, "socket1") & ";" & equipValue(item, "socket2") & ";" & equipValue(item, "socket3") & ";" & bonusId & ";" & _
+            equipValue(item, "socket1", "") & ";" & equipValue(item, "socket2", "") & ";" & equipValue(item, "socket3", "") & ";" & bonusId & ";" & _
             equipValue(item, "int") & ";" & equipValue(item, "sta") & ";" & equipValue(item, "splpwr") & ";" & equipValue(item, "hitrtng") & ";" & _
             equipValue(item, "critstrkrtng") & ";" & equipValue(item, "hastertng") & ";0;0"
         AllItemsArray_Name.Add(name, record)

@@ -12,11 +12,13 @@ Partial Public Class Form1
     Private Sub GearToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GearToolStripMenuItem1.Click
         Dim GearImport As New ItemImporter_Gear
         GearImport.ShowDialog(Me)
+        GearImport.Dispose()
     End Sub
 
     Private Sub GemToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GemToolStripMenuItem1.Click
         Dim GemImport As New ItemImporter_Gem
         GemImport.ShowDialog(Me)
+        GemImport.Dispose()
     End Sub
 
     Private Sub EnchantToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -27,21 +29,25 @@ Partial Public Class Form1
     Private Sub GearToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GearToolStripMenuItem2.Click
         Dim GearEditor As New ItemEditor_Gear
         GearEditor.ShowDialog(Me)
+        GearEditor.Dispose()
     End Sub
 
     Private Sub GemsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GemsToolStripMenuItem.Click
         Dim GemEditor As New ItemEditor_Gems
         GemEditor.ShowDialog(Me)
+        GemEditor.Dispose()
     End Sub
 
     Private Sub EnchantsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnchantsToolStripMenuItem.Click
         Dim EnchantEditor As New ItemEditor_Enchants
         EnchantEditor.ShowDialog(Me)
+        EnchantEditor.Dispose()
     End Sub
 
     Private Sub SocketBonusToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SocketBonusToolStripMenuItem.Click
         Dim SocketBonusEdit As New ItemEditor_Sockets
         SocketBonusEdit.ShowDialog(Me)
+        SocketBonusEdit.Dispose()
     End Sub
 
     Private Sub ComparisonToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComparisonToolStripMenuItem.Click
@@ -71,6 +77,7 @@ Partial Public Class Form1
 
             Dim ItemCompare As New ItemComparison
             ItemCompare.ShowDialog(Me)
+            ItemCompare.Dispose()
         End If
     End Sub
 
@@ -79,6 +86,7 @@ Partial Public Class Form1
         Dim aboutBox As New AboutBox1
 
         aboutBox.ShowDialog(Me)
+        aboutBox.Dispose()
 
     End Sub
 
@@ -89,6 +97,7 @@ Partial Public Class Form1
         Dim opengemopt As New GemSelector
         opengemopt.gemwindow = gemwindow
         opengemopt.ShowDialog(Me)
+        opengemopt.Dispose()
     End Sub
 
     Private Sub EnchantButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HeadEnchButt.Click, ShoulderEnchButt.Click, BackEnchButt.Click, ChestEnchButt.Click, WristEnchButt.Click, MainHandEnchButt.Click, OffHandEnchButt.Click, HandsEnchButt.Click, LegsEnchButt.Click, FeetEnchButt.Click, WaistEnchButt.Click
@@ -102,6 +111,7 @@ Partial Public Class Form1
             Dim EnchantWindow As New EnchantSelector
             EnchantWindow.enchantWindow = temp1
             EnchantWindow.ShowDialog(Me)
+            EnchantWindow.Dispose()
 
             ' The waist gem button is rechecked after every enchant dialog closes, not just the
             ' waist one, so it reflects what was picked in the dialog. With enchant "1230012" on
@@ -113,10 +123,12 @@ Partial Public Class Form1
 
                 ' Fields 5 to 7 of the semicolon-separated Waist record decide visibility. The
                 ' button shows when any field is not "0" and any field is non-empty.
-                If (temp2(5) <> "0" Or temp2(6) <> "0" Or temp2(7) <> "0") And (temp2(5) <> "" Or temp2(6) <> "" Or temp2(7) <> "") Then
-                    WaistGemButt.Show()
-                Else
-                    WaistGemButt.Hide()
+                If UBound(temp2) > 0 Then
+                    If (temp2(5) <> "0" Or temp2(6) <> "0" Or temp2(7) <> "0") And (temp2(5) <> "" Or temp2(6) <> "" Or temp2(7) <> "") Then
+                        WaistGemButt.Show()
+                    Else
+                        WaistGemButt.Hide()
+                    End If
                 End If
 
             End If

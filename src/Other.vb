@@ -112,10 +112,12 @@ Public Module Other
         Dim LvBArray() As String = Split(Variables.Spells("LvB" & StoredShamanLevel), ",")
         Dim FLArray() As String = Split(Variables.Spells("FS" & StoredShamanLevel), ",")
         Dim CLArray() As String = Split(Variables.Spells("CL" & StoredShamanLevel), ",")
-        If CurrentGems("Head").ToString.Contains("34220") Or CurrentGems("Head").ToString.Contains("41285") Then
-            StoredMetaCrit = 1
-        Else
-            StoredMetaCrit = 0
+        If CurrentGems("Head") <> "" Then
+            If CurrentGems("Head").ToString.Contains("34220") Or CurrentGems("Head").ToString.Contains("41285") Then
+                StoredMetaCrit = 1
+            Else
+                StoredMetaCrit = 0
+            End If
         End If
         ' Relics add to LvB minimum and maximum (indices 0 and 1). When more than one id matches,
         ' the later test sets the shared bonus.

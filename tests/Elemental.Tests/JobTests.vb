@@ -47,7 +47,6 @@ Public Class JobTests
     Public Sub FireWithTheSimulationLogsEveryCast()
         Dim form As Form1 = StartForm()
         EnterStats(form)
-        Pick(form.HeadCombo, "Valorous Earthshatter Helm")
         form.TextBox1.Clear()
         form.doModel.Checked = False
         fire(form)
@@ -209,6 +208,8 @@ Public Class JobTests
         Assert.False(form.GoFTWCheckBox.Checked)
         Assert.Equal("Valorous Earthshatter Helm", form.HeadCombo.Text)
         Assert.Equal("Totem of Hex", form.RelicCombo.Text)
+        Assert.True(form.HeadGemButt.Visible)
+        Assert.False(form.BackGemButt.Visible)
         Assert.Equal("41285;40119;0", CurrentGems("Head"))
         Assert.Equal("1128", getEnchantInfo(CurrentEnchants("OffHand"), 0))
         ' Flametongue Weapon with 3 points of Elemental Weapons, and the Totem of Wrath glyph.
@@ -219,14 +220,19 @@ Public Class JobTests
     <Fact>
     Public Sub ImportGearAddsItemsFromTheItemDatabase()
         Dim form As Form1 = StartForm()
-        WithDialogs(Sub() form.GearToolStripMenuItem1.PerformClick(),
+        Dim dialog As Form = Nothing
+        WithDialogs(Sub()
+                        form.GearToolStripMenuItem1.PerformClick()
+                        Assert.True(dialog.IsDisposed)
+                    End Sub,
                     Sub(importer)
+                        dialog = importer
                         CType(importer, ItemImporter_Gear).ItemTextBox.Text = "40398;12345;40516"
                         CType(importer, ItemImporter_Gear).GearImportButton.PerformClick()
                     End Sub)
         Assert.Contains("Process complete.", Messages)
         Assert.Contains("Leggings of Mortal Arrogance", form.LegsCombo.Items.Cast(Of String))
-        Assert.Contains("40398;Leggings of Mortal Arrogance;1094;0;2;4;0;3877;58;63;89;0;51;0", File.ReadAllText("Data/gear.data"))
+        Assert.Contains("40398;Leggings of Mortal Arrogance;1094;0;2;4;;3877;58;63;89;0;51;0", File.ReadAllText("Data/gear.data"))
         Assert.Equal("3877;40398;+5 SP;5;0;0;0;0;0;0", SocketBonus_Id("3877"))
         Assert.Contains("3877;40398;+5 SP;", File.ReadAllText("Data/socketbonus.data"))
         Assert.False(AllItemsArray_Id.Contains("12345"))
@@ -404,8 +410,6 @@ Public Class JobTests
         WithDialogs(Sub() form.HeadEnchButt.PerformClick())
         Assert.Equal({"No item selected."}, Messages.ToArray())
 
-        ' After every enchant dialog Form1 reads the waist item's sockets, so a waist item is worn.
-        Pick(form.WaistCombo, "Belt of False Dignity")
         Pick(form.HeadCombo, "Valorous Earthshatter Helm")
         Dim offered As New List(Of String)
         WithDialogs(Sub() form.HeadEnchButt.PerformClick(),
@@ -417,7 +421,7 @@ Public Class JobTests
                     End Sub)
         Assert.Equal({"None", "Arcanum of Burning Mysteries", "Arcanum of Dominance"}, offered.OrderBy(Function(n) n <> "None").ThenBy(Function(n) n).ToArray())
         Assert.Equal(getEnchantInfo("3820", 1), CurrentEnchants("Head"))
-        Assert.Equal("163", form.SpellPower.Text)
+        Assert.Equal("111", form.SpellPower.Text)
     End Sub
 
     <Fact>
