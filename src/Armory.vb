@@ -170,7 +170,7 @@ Public Module Armory
     End Function
 
     ''' <summary>
-    ''' jsonEquip holds "key":value pairs; a key that is absent gives absent, "0" unless the caller names another.
+    ''' jsonEquip holds "key":value pairs; a key that is absent gives the value of absent, "0" unless the caller names another.
     ''' </summary>
     Private Function equipValue(ByVal item As XmlElement, ByVal key As String, Optional ByVal absent As String = "0") As String
         Dim found As Match = Regex.Match(item("jsonEquip").InnerText, """" & key & """:(-?\d+)")
