@@ -19,6 +19,7 @@ Module DataFiles
                 CurrentGems.Clear()
                 CurrentEnchants.Clear()
                 GearSetHash.Clear()
+                Form1.SetCombo.Items.Clear()
                 CharSaveFile = File.ReadAllLines(Form1.LoadChar.FileName)
                 'Check version
                 strLastVersion = CharSaveFile(0)
@@ -268,12 +269,12 @@ Module DataFiles
                     If UBound(CharSaveFile) > 4 Then
                         Dim x As Integer = 0
                         For x = 5 To CharSaveFile.Count - 1
-                            Dim tempparts() As String = Split(CharSaveFile(x), ",")
+                            Dim tempparts() As String = Split(CharSaveFile(x).Replace(" ", ""), ",")
                             ' SaveCharacterData ends its text with vbCrLf and then calls
                             ' WriteLine, so every saved file ends with an empty line. This check
                             ' skips it.
                             If CharSaveFile(x) <> "" Then
-                                CharSaveFile(x).Replace(" ", "")
+                                CharSaveFile(x) = CharSaveFile(x).Replace(" ", "")
                                 GearSetHash(tempparts(0)) = CharSaveFile(x)
                                 Form1.SetCombo.Items.Add(tempparts(0))
                             End If
@@ -439,11 +440,12 @@ Module DataFiles
         'Set CurrentSet
         temparts = ""
         ' An empty set name is saved as "Default". temparts is kept because it is the key the gear
-        ' set loop below skips.
+        ' set loop below skips. Commas and periods are taken out of the name, as the set save
+        ' does, since the load splits on them.
         If Form1.SetCombo.Text = "" Then
             temparts += "Default"
         Else
-            temparts += Form1.SetCombo.Text
+            temparts += Replace(Replace(Form1.SetCombo.Text, ",", ""), ".", "")
         End If
         tempString += temparts & ","
 

@@ -123,8 +123,8 @@ Partial Public Class Form1
     Public Sub updateRatings()
         ' Perform Calculations
         If ShamanLevel.Text <> "" Then
-            ' A blank Add box leaves its value at 0. Any other text is converted implicitly to a
-            ' number.
+            ' A blank or non-numeric Add box leaves its value at 0. Any other text is converted
+            ' implicitly to a number.
             Dim AddSPVal As Integer = 0
             Dim AddHitVal As Integer = 0
             Dim AddHasteVal As Integer = 0
@@ -138,19 +138,19 @@ Partial Public Class Form1
             End If
 
             ' ADD Stats
-            If AddSpellDmg.Text <> "" Then
+            If IsNumeric(AddSpellDmg.Text) Then
                 AddSPVal = AddSpellDmg.Text
             End If
-            If AddHitRate.Text <> "" Then
+            If IsNumeric(AddHitRate.Text) Then
                 AddHitVal = AddHitRate.Text
             End If
-            If AddHasteRate.Text <> "" Then
+            If IsNumeric(AddHasteRate.Text) Then
                 AddHasteVal = AddHasteRate.Text
             End If
-            If AddCritPerc.Text <> "" Then
+            If IsNumeric(AddCritPerc.Text) Then
                 AddCritPercVal = AddCritPerc.Text
             End If
-            If AddCritRate.Text <> "" Then
+            If IsNumeric(AddCritRate.Text) Then
                 AddCritRateVal = AddCritRate.Text
             End If
 
@@ -365,9 +365,9 @@ Partial Public Class Form1
             Else
                 SpellPower.Text = CInt(SpellPower.Text) - (CInt(Variables.TotemHash("TOW" & TOWDiff)) * 0.3)
             End If
-        End If
-        If CInt(SpellPower.Text) < 0 Then
-            SpellPower.Text = 0
+            If CInt(SpellPower.Text) < 0 Then
+                SpellPower.Text = 0
+            End If
         End If
     End Sub
 #End Region

@@ -115,8 +115,8 @@ Partial Public Class Form1
 
             ' The waist gem button is rechecked after every enchant dialog closes, not just the
             ' waist one, so it reflects what was picked in the dialog. With enchant "1230012" on
-            ' Waist, the button shows whatever the item's socket fields hold.
-            If temp1 = "WaistEnchButt" And Variables.CurrentEnchants("Waist") = "1230012" Then
+            ' Waist, the button shows, whatever the item's socket fields hold.
+            If Variables.CurrentEnchants("Waist") = "1230012" Then
                 WaistGemButt.Show()
             Else
                 Dim temp2 As String() = Split(Variables.CurrentGear("Waist"), ";")

@@ -11,8 +11,9 @@ Partial Public Class Form1
             ' name and 17 item IDs, the second 17 gem values and the third 17 enchant IDs, each
             ' comma separated. Slot order here must match the indexes used on load.
             Dim ItemSet As String = ""
-            ' The name is field 0 of the first section, so a set name containing a comma or period
-            ' shifts every field read back on load.
+            ' The name is field 0 of the first section, so commas and periods are taken out of it;
+            ' they would shift every field read back on load.
+            SetCombo.Text = Replace(Replace(SetCombo.Text, ",", ""), ".", "")
             ItemSet = ItemSet + SetCombo.Text + ","
             ItemSet = ItemSet & (getItemIDFromName(HeadCombo.Text) & ",")
             ItemSet = ItemSet & (getItemIDFromName(NeckCombo.Text) & ",")
@@ -83,7 +84,8 @@ Partial Public Class Form1
 
     Private Sub SetLoadButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetLoadButton.Click
         'Load data in a set to the gear boxes.
-        If SetCombo.Text <> "" Then
+        ' A name that was never saved loads nothing and leaves the gear as it is.
+        If GearSetHash.ContainsKey(SetCombo.Text) Then
             ' Stays True while the slot boxes and tables are refilled, and is reset only after the
             ' last enchant is added.
             LoadDisable = True
@@ -99,8 +101,6 @@ Partial Public Class Form1
             Dim GemComma() As String
             Dim EnchantComma() As String
 
-            ' A name that was never saved gives an empty string, which splits to a single element,
-            ' so reading section 1 throws IndexOutOfRangeException.
             ItemComma = Split(CStr(GearSetHash(SetCombo.Text)), ".")
             ' Field 0 holds the set name, so items are read from index 1 while gems and enchants
             ' start at 0.
@@ -254,14 +254,14 @@ Partial Public Class Form1
 
         'Restrain possible false values for level and cycle choices.
         If ShamanLevel.Text <> "" Then
-            ' CInt throws on non-numeric text and rounds halves to even, so "74.5" becomes 74 and
-            ' still counts as below 75.
-            If CInt(ShamanLevel.Text) < 70 Then
+            ' Non-numeric text gets the level message. CInt rounds halves to even, so "74.5" becomes
+            ' 74 and still counts as below 75.
+            If Not IsNumeric(ShamanLevel.Text) OrElse CInt(ShamanLevel.Text) < 70 Then
                 MessageBox.Show("This program only models level 70 and up.  Adjust your level.", "Invalid Level", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 ValuesOK = False
             End If
             ' CYCLE must equal one of these exact names for the Lava Burst level rule to apply.
-            If CInt(ShamanLevel.Text) < 75 And (CYCLE = "LB/LvB" Or CYCLE = "LB/CL/LvB") Then
+            If IsNumeric(ShamanLevel.Text) AndAlso CInt(ShamanLevel.Text) < 75 And (CYCLE = "LB/LvB" Or CYCLE = "LB/CL/LvB") Then
                 MessageBox.Show("Lava Burst is not valid for sub-level 75.  Adjust your level or cycle.", "Invalid Selection", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 ValuesOK = False
             End If

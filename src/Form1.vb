@@ -15,14 +15,10 @@ Partial Public Class Form1
         Dim Verdict As Boolean = checkValues()
         If Verdict = True Then
             preRunTasks()
-            BGWork.RunWorkerAsync()
             ' The ten-point figures come only from the model, so the update button is offered only
-            ' after a model run.
-            If Me.doModel.Checked = True Then
-                TenBoxUpdate.Enabled = True
-            Else
-                TenBoxUpdate.Enabled = False
-            End If
+            ' once a model run has completed.
+            TenBoxUpdate.Enabled = False
+            BGWork.RunWorkerAsync()
         End If
     End Sub
 
@@ -102,6 +98,7 @@ Partial Public Class Form1
             TextBox1.AppendText(doLavaBurstStat)
             TextBox1.AppendText(ControlChars.NewLine)
             updateCompareBoxes()
+            If Me.doModel.Checked = True Then TenBoxUpdate.Enabled = True
         End If
     End Sub
 
@@ -211,14 +208,18 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Fills the four boxes from the values the worker stored, then enables the update button
-    ''' again.
+    ''' Fills the four boxes from the values the worker stored, or reports the worker's error in
+    ''' the results, then enables the update button again.
     ''' </summary>
     Private Sub TenBox_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles TenBoxWorker.RunWorkerCompleted
-        Me.TenSPBox.Text = StoredTenSPBox.ToString
-        Me.TenHitBox.Text = StoredTenHitBox.ToString
-        Me.TenCritBox.Text = StoredTenCritBox.ToString
-        Me.TenHasteBox.Text = StoredTenHasteBox.ToString
+        If Not (e.Error Is Nothing) Then
+            TextBox1.AppendText("There was an error in the operation:" & ControlChars.NewLine + e.Error.ToString)
+        Else
+            Me.TenSPBox.Text = StoredTenSPBox.ToString
+            Me.TenHitBox.Text = StoredTenHitBox.ToString
+            Me.TenCritBox.Text = StoredTenCritBox.ToString
+            Me.TenHasteBox.Text = StoredTenHasteBox.ToString
+        End If
         Me.TenBoxUpdate.Enabled = True
     End Sub
 

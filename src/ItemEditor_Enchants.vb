@@ -32,8 +32,9 @@ Public Class ItemEditor_Enchants
             Dim newenchant As String = IDTextBox.Text & ";" & NameTextBox.Text & ";" & slot & ";" & SpDmgTextBox.Text & ";" & CritTextBox.Text & ";" & HitTextBox.Text & ";" & HasteTextBox.Text & ";" & IntTextBox.Text & ";" & StamTextBox.Text
 
             ' The old name key is removed before the new one is added, so a rename does not leave
-            ' both keys. Add throws if another enchant already has the new name, and the Catch
-            ' reports it.
+            ' both keys. A new name that another enchant already has is refused first, and the
+            ' Catch reports it.
+            If NameTextBox.Text <> name(0) And Variables.EnchantHash_Name.ContainsKey(NameTextBox.Text) Then Throw New ArgumentException("Another enchant is named " & NameTextBox.Text & ".")
             Variables.EnchantHash_Name.Remove(name(0))
             Variables.EnchantHash_Name.Add(NameTextBox.Text, newenchant)
             ' IDTextBox is read-only, so this always overwrites the record stored under the same
@@ -63,6 +64,7 @@ Public Class ItemEditor_Enchants
     End Sub
 
     Private Sub EnchEditDeleteButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnchEditDeleteButton.Click
+        If EnchantComboBox.Text = "" Then Exit Sub
         Try
             Variables.EnchantHash_Name.Remove(Split(EnchantComboBox.Text, " ; ")(0))
             Variables.EnchantHash_Id.Remove(IDTextBox.Text)

@@ -8,7 +8,9 @@ Public Class ItemEditor_Gear
 
     Private Sub ItemComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ItemComboBox.SelectedIndexChanged
         ' Record layout: field 0 is the slot ID, 1 the item ID, 3 armor, 5 to 7 the sockets, 8 the
-        ' socket bonus ID and 9 to 14 the stats.
+        ' socket bonus ID and 9 to 14 the stats. A name with no record, as when the list is
+        ' reloaded, fills nothing.
+        If Not AllItemsArray_Name.ContainsKey(ItemComboBox.Text) Then Exit Sub
         Dim data As String() = Split(AllItemsArray_Name.Item(ItemComboBox.Text), ";")
         SlotCombo.Text = getSlotName(data(0).ToString)
         IDTextBox.Text = data(1)
@@ -211,8 +213,8 @@ Public Class ItemEditor_Gear
         For Each activeBonus In SocketBonus_Name
             BonusCombo.Items.Add(activeBonus.Key)
         Next
-        ItemComboBox.Sorted = True
-        ItemComboBox.Text = ""
+        BonusCombo.Sorted = True
+        BonusCombo.Text = ""
     End Sub
 
     Private Sub SlotSelectComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SlotSelectComboBox.SelectedIndexChanged

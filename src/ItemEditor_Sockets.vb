@@ -77,8 +77,9 @@ Public Class ItemEditor_Sockets
             SocketBonus_Id.Remove(IDTextBox.Text)
 
             SocketFile = New StreamWriter("Data/socketbonus.data", False)
-            ' This pass writes every value from SocketBonus_Name, including empty ones.
-            For Each Entry As Object In SocketBonus_Name
+            ' This pass writes every value from SocketBonus_Id, as the save does, including empty
+            ' ones.
+            For Each Entry As Object In SocketBonus_Id
                 SocketFile.WriteLine(Entry.value)
             Next
             SocketFile.Close()
@@ -166,8 +167,13 @@ Public Class ItemEditor_Sockets
 
     Private Function getItemId(ByVal name)
         Dim id As String = ""
-        Dim splitArray As String() = Split(AllItemsArray_Name.Item(name), ";")
-        id = splitArray(1)
+        If AllItemsArray_Name.Contains(name) Then
+            Dim splitArray As String() = Split(AllItemsArray_Name.Item(name), ";")
+            id = splitArray(1)
+        ElseIf SocketBonus_Id.Contains(IDTextBox.Text) Then
+            ' An item missing from AllItemsArray_Name, shown as "Unknown", keeps the id the record has.
+            id = Split(SocketBonus_Id.Item(IDTextBox.Text), ";")(1)
+        End If
         Return id
     End Function
 

@@ -6,10 +6,10 @@ Public Class ItemImporter_Gem
                                            ";")
             Dim gemId As String = ""
             For Each gemId In gemArr
-                If Not (gemId = "") Then
+                ' Only numbers are IDs; any other entry is passed over.
+                If IsNumeric(gemId) Then
                     If Not GemHash_Id.Contains(gemId) Then
                         Dim gemDat As String = ""
-                        ' IDs must be whole numbers; CInt throws on any other text.
                         gemDat = CStr(parseGemFromWowhead(CInt(gemId)))
                         Dim tmpAry As String() = Split(gemDat, ";")
                         ' Each gem is stored under both its ID and its name, field 1.

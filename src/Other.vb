@@ -232,7 +232,7 @@ Public Module Other
             ' the last tick, and at most one tick is logged per pass. Record: 5, damage, crit
             ' flag, Temperature, timestamp.
             If FSTicksUp = 1 And (LastFSTick + FSDamage + 3) <= LBDamage Then
-                temp = doFlameShockDoT(FLArray(3), StoredSpellDmg + UnrelentingStormBonus, ClearcastFS, SpellCritDamage)
+                temp = doFlameShockDoT(FLArray(3), StoredSpellDmg, ClearcastFS, SpellCritDamage)
                 rawDamage.Add("5," & temp(0) & "," & temp(1) & "," & Temperature & "," & (FSDamage + LastFSTick + 3))
                 LastFSTick += 3
             End If
@@ -834,7 +834,7 @@ Public Module Other
             Dim timeSpent As Decimal = Form1.FightLength.Text * 60
             Form1.DPSforCycle.Text = Math.Round(((LBCastsGood + OverloadGood + LvBCastsGood + CLCastsGood + FSCastsGood + FSDoTGood) / timeSpent), 2)
             ' The rates count only cast records; overloads and DoT ticks are not in TotalSpells.
-            Form1.EffectiveCritRate.Text = Math.Round(((LightningBoltCrits + LavaBurstCrits + OverloadCrits + ChainLightningCrits + FlameShockCrits) / TotalSpells) * 100, 2) & "%"
+            Form1.EffectiveCritRate.Text = Math.Round(((LightningBoltCrits + LavaBurstCrits + ChainLightningCrits + FlameShockCrits) / TotalSpells) * 100, 2) & "%"
             Form1.EffectiveHitRate.Text = Math.Round(((TotalSpells - misses) / TotalSpells) * 100, 2) & "%"
             Dim ClearcastUptime As Decimal = Math.Round((clear / TotalSpells), 2) * 100
             Form1.TextBox1.AppendText(vbNewLine & "Total Spells: " & TotalSpells & vbNewLine)

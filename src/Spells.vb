@@ -185,8 +185,11 @@ Module Spells
             End If
             rawDamage.Add(overload & "," & mydam.ToString() & "," & spellcrit.ToString() & "," & clearcastingstate & "," & currentTime)
             If spellcrit = 2 Then
-                ' A crit here always logs "6", whatever the clearcasting state was.
-                rawDamage.Add("6")
+                If clearcastingstate = 0 Then
+                    rawDamage.Add("6")
+                Else
+                    rawDamage.Add("10")
+                End If
                 CLEARCAST = 2
                 clearcastingstate = 1
             Else
@@ -220,7 +223,7 @@ Module Spells
         ' coefficient applies to 1600.
         stormeatfire = dmgbonus * ((CInt(TalentsHash("StormEarthFire")) * 20) / 100)
         dotmod = (dmgbonus + stormeatfire) * CDec(Coefficients("FSDoT"))
-        critdmg = dottick * (1 - CDec(TalentsHash("Concuss")))
+        critdmg = dottick * (CDec(TalentsHash("Concuss")) - 1)
         mydamage = dottick + critdmg + dotmod
         ' The clearcasting bonus is applied before the crit roll, so a crit tick scales the
         ' boosted value.
@@ -316,7 +319,7 @@ Module Spells
         dottick = fsdotav / 6
         stormeatfire = dmgbonus * ((CInt(TalentsHash("StormEarthFire")) * 20) / 100)
         dotmod = (dmgbonus + stormeatfire) * CDec(Coefficients("FSDoT"))
-        critdmg = dottick * (1 - CDec(TalentsHash("Concuss")))
+        critdmg = dottick * (CDec(TalentsHash("Concuss")) - 1)
         mydamage = dottick + critdmg + dotmod
         If StoredMetaCrit = 1 Then critmult = 0.545
         critmult = critmult * TalentsHash("EleFury")

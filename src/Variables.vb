@@ -5,7 +5,7 @@
 Public Module Variables
     Public charName As String = ""
     Public charRealm As String = ""
-    Public charZone As String = "'"
+    Public charZone As String = ""
     ''' <summary>
     ''' ArrayList and Hashtable hold Object, so callers must cast what they read. A Hashtable lookup
     ''' on a missing key returns Nothing rather than throwing.

@@ -49,7 +49,12 @@ Public Class JobTests
         EnterStats(form)
         form.TextBox1.Clear()
         form.doModel.Checked = False
+        ' Every bolt crits, and a third of them overload: the crit rate still counts casts only.
+        form.LightningOverload.Text = "3"
+        form.CritPercent.Text = "100"
         fire(form)
+        Assert.Contains("Lighting Overload: ", form.TextBox1.Text)
+        Assert.True(CDec(form.EffectiveCritRate.Text.TrimEnd("%"c)) <= 100)
         Assert.Contains("Lightning Bolt: ", form.TextBox1.Text)
         Assert.Contains("Total Spells: ", form.TextBox1.Text)
         Assert.Matches("^\[ *\d+\.\d{3}\] Lightning Bolt: ", form.TextBox1.Lines(0))
@@ -72,8 +77,22 @@ Public Class JobTests
     Public Sub TenFiguresGiveTheGainOfEachStat()
         Dim form As Form1 = StartForm()
         EnterStats(form)
-        fire(form)
+        WithDialogs(Sub()
+                        form.FireButton.PerformClick()
+                        ' No baseline until the model run is done.
+                        Assert.False(form.TenBoxUpdate.Enabled)
+                        WaitFor(form.BGWork)
+                    End Sub)
         Assert.True(form.TenBoxUpdate.Enabled)
+        form.ShamanLevel.Text = "85"
+        WithDialogs(Sub()
+                        form.TenBoxUpdate.PerformClick()
+                        WaitFor(form.TenBoxWorker)
+                    End Sub)
+        Assert.Contains("There was an error in the operation:", form.TextBox1.Text)
+        Assert.Equal("", form.TenSPBox.Text)
+
+        form.ShamanLevel.Text = "80"
         WithDialogs(Sub()
                         form.TenBoxUpdate.PerformClick()
                         WaitFor(form.TenBoxWorker)
@@ -109,6 +128,8 @@ Public Class JobTests
         form.TotemofWrath.Checked = True
         Assert.Equal("361", form.SpellPower.Text)
         Assert.Equal("3", form.AddCritLabel.Text)
+        form.AddSpellDmg.Text = "-"
+        Assert.Equal("361", form.SpellPower.Text)
         form.AddSpellDmg.Text = "50"
         Assert.Equal("411", form.SpellPower.Text)
         form.EbonPlaguebringer.Checked = True
@@ -116,6 +137,12 @@ Public Class JobTests
         Assert.False(form.EbonPlaguebringer.Checked)
         form.GoLCheckBox.Checked = True
         Assert.Equal(0.1D, StoredGoLvBCheck)
+
+        ' Without a level the Grace of Air box changes nothing, even with no spell power.
+        form.ShamanLevel.Text = ""
+        form.SpellPower.Text = ""
+        form.GoToWCheckBox.Checked = True
+        Assert.Equal("", form.SpellPower.Text)
     End Sub
 
     <Fact>
@@ -125,12 +152,18 @@ Public Class JobTests
         Pick(form.HeadCombo, "Valorous Earthshatter Helm")
         CurrentGems("Head") = "41285;40119;0"
         CurrentEnchants("Head") = getEnchantInfo("3820", 1)
-        form.SetCombo.Text = "Raid"
+        form.SetCombo.Text = "Raid.1"
         WithDialogs(Sub() form.SetSaveButton.PerformClick())
         Assert.Contains("Set saved", Messages)
 
         Pick(form.HeadCombo, "Crown of Hidden Storms")
-        form.SetCombo.Text = "Raid"
+        form.SetCombo.Text = "Never saved"
+        WithDialogs(Sub() form.SetLoadButton.PerformClick())
+        Assert.Equal("Crown of Hidden Storms", form.HeadCombo.Text)
+        Assert.Equal(AllItemsArray_Name("Crown of Hidden Storms"), CurrentGear("Head"))
+        Assert.False(LoadDisable)
+
+        form.SetCombo.Text = CStr(form.SetCombo.Items(0))
         WithDialogs(Sub() form.SetLoadButton.PerformClick())
         Assert.Equal("Valorous Earthshatter Helm", form.HeadCombo.Text)
         Assert.Equal("41285;40119;0", CurrentGems("Head"))
@@ -140,8 +173,8 @@ Public Class JobTests
         Assert.True(CInt(form.DPSforCycle.Text) > 0)
 
         WithDialogs(Sub() form.SetDeleteButton.PerformClick())
-        Assert.False(GearSetHash.Contains("Raid"))
-        Assert.DoesNotContain("Raid", form.SetCombo.Items.Cast(Of String))
+        Assert.Equal(0, GearSetHash.Count)
+        Assert.Equal(0, form.SetCombo.Items.Count)
     End Sub
 
     <Fact>
@@ -171,7 +204,7 @@ Public Class JobTests
         form.CharSelect.Text = "Thrallson"
         form.RealmSelect.Text = "Earthen Ring"
         form.Concussion.Text = "5"
-        form.SetCombo.Text = "Raid"
+        form.SetCombo.Text = "Raid.1"
         WithDialogs(Sub() form.SaveCharacterDataToolStripMenuItem.PerformClick())
 
         Pick(form.HeadCombo, "Crown of Hidden Storms")
@@ -185,7 +218,7 @@ Public Class JobTests
         Assert.Equal("5", form.Concussion.Text)
         Assert.Equal("Valorous Earthshatter Helm", form.HeadCombo.Text)
         Assert.Equal("41285;40119;0", CurrentGems("Head"))
-        Assert.True(GearSetHash.Contains("Raid"))
+        Assert.True(GearSetHash.Contains("Raid1"))
         Assert.Equal("88", form.SpellPower.Text)
     End Sub
 
@@ -247,7 +280,7 @@ Public Class JobTests
         Dim form As Form1 = StartForm()
         WithDialogs(Sub() form.GemToolStripMenuItem1.PerformClick(),
                     Sub(importer)
-                        CType(importer, ItemImporter_Gem).GemTextBox.Text = "40051;40113"
+                        CType(importer, ItemImporter_Gem).GemTextBox.Text = "Topaz;40051;40113"
                         CType(importer, ItemImporter_Gem).GemImportButton.PerformClick()
                     End Sub)
         Assert.Contains("Process complete.", Messages)
@@ -315,12 +348,22 @@ Public Class JobTests
                         Assert.Equal("Wrist", enchants.SlotTextBox.Text)
                         enchants.SpDmgTextBox.Text = "31"
                         enchants.EnchEditSaveButton.PerformClick()
+                        ' The list is cleared after a save, while the ID box keeps 2332.
+                        enchants.EnchEditDeleteButton.PerformClick()
+                        enchants.EnchantComboBox.SelectedItem = "Greater Speed ; (Back)"
+                        enchants.NameTextBox.Text = "Greater Intellect"
+                        enchants.EnchEditSaveButton.PerformClick()
                         enchants.EnchantComboBox.SelectedItem = "Icewalker ; (Feet)"
                         enchants.EnchEditDeleteButton.PerformClick()
                         enchants.Close()
                     End Sub)
-        Assert.Equal({"Enchant saved", "Enchant deleted"}, Messages.ToArray())
+        Assert.Equal(3, Messages.Count)
+        Assert.Equal({"Enchant saved", "Enchant deleted"}, {Messages(0), Messages(2)})
+        Assert.StartsWith("Error while saving:", Messages(1))
+        Assert.Equal("Greater Speed", Split(EnchantHash_Name("Greater Speed"), ";")(1))
+        Assert.True(EnchantHash_Id.Contains("2332"))
         Dim data As String = File.ReadAllText("Data/enchants.data")
+        Assert.Contains("3831;Greater Speed;16;", data)
         Assert.Contains("2332;Superior Spellpower;9;31;0;0;0;0;0", data)
         Assert.DoesNotContain("3826", data)
     End Sub
@@ -328,6 +371,11 @@ Public Class JobTests
     <Fact>
     Public Sub SocketBonusEditorSavesAndDeletes()
         Dim form As Form1 = StartForm()
+        ' The gown that +6 Crit was first seen on is gone from the items, as after a gear delete;
+        ' a second +6 Crit bonus stands in the ID table alone, as a repeated label loads.
+        AllItemsArray_Name.Remove("Gown of the Spell-Weaver")
+        AllItemsArray_Id.Remove("40526")
+        SocketBonus_Id("3313") = "3313;40526;+6 Crit;0;6;0;0;0;0;0"
         WithDialogs(Sub() form.SocketBonusToolStripMenuItem.PerformClick(),
                     Sub(editor)
                         Dim bonuses As ItemEditor_Sockets = CType(editor, ItemEditor_Sockets)
@@ -336,13 +384,19 @@ Public Class JobTests
                         Assert.Equal("7", bonuses.AmountCombo.Text)
                         bonuses.AmountCombo.Text = "9"
                         bonuses.SocketSave.PerformClick()
+                        bonuses.SocketCombo.SelectedItem = "+6 Crit"
+                        Assert.Equal("Unknown", bonuses.FirstSeenTextBox.Text)
+                        bonuses.AmountCombo.Text = "8"
+                        bonuses.SocketSave.PerformClick()
                         bonuses.SocketCombo.SelectedItem = "+6 Hit"
                         bonuses.SocketDelete.PerformClick()
                         bonuses.Close()
                     End Sub)
-        Assert.Equal({"Bonus saved", "Socket Bonus deleted"}, Messages.ToArray())
+        Assert.Equal({"Bonus saved", "Bonus saved", "Socket Bonus deleted"}, Messages.ToArray())
         Dim data As String = File.ReadAllText("Data/socketbonus.data")
         Assert.Contains("3602;40516;+9 SP;9;0;0;0;0;0;0", data)
+        Assert.Contains("3312;40526;+8 Crit;0;8;0;0;0;0;0", data)
+        Assert.Contains("3313;40526;+6 Crit;", data)
         Assert.DoesNotContain("2872", data)
     End Sub
 

@@ -67,6 +67,11 @@ Public Class RuleTests
         Assert.Equal({True, False, False}, visible)
         Assert.Equal("40113;0;0", CurrentGems("Waist"))
         Assert.Equal(CStr(52 + 23), form.SpellPower.Text)
+
+        ' Another slot's enchant leaves the buckle's socket offered.
+        Pick(form.HeadCombo, "Valorous Earthshatter Helm")
+        WithDialogs(Sub() form.HeadEnchButt.PerformClick())
+        Assert.True(form.WaistGemButt.Visible)
     End Sub
 
     <Fact>
@@ -107,6 +112,22 @@ Public Class RuleTests
         Assert.Equal({"Lava Burst is not valid for sub-level 75.  Adjust your level or cycle."}, Messages.ToArray())
         Assert.False(form.BGWork.IsBusy)
         Assert.Equal("", form.TextBox1.Text)
+
+        form.ShamanLevel.Text = "eighty"
+        Messages.Clear()
+        WithDialogs(Sub() form.FireButton.PerformClick())
+        Assert.Equal({"This program only models level 70 and up.  Adjust your level."}, Messages.ToArray())
+        Assert.False(form.BGWork.IsBusy)
+    End Sub
+
+    <Fact>
+    Public Sub ConcussionRaisesFlameShockTicks()
+        StartForm()
+        TalentsHash("Concuss") = 1.05D
+        ' 1374 over six ticks is 229, and 5% of it 11; no spell power and no crit chance.
+        Assert.Equal(240, CInt(doFlameShockDoTModel(1374, 0, 1D)))
+        StoredCritPerc = 0
+        Assert.Equal("240", doFlameShockDoT(1374, 0, 0, 1D)(0))
     End Sub
 
     <Fact>
