@@ -17,7 +17,7 @@ Public Module Other
         ' add nothing in the model.
         If Form1.ElementalFury.Text <> "0" Then TalentsHash("EleFury") = CDec(1.5 + Form1.ElementalFury.Text * 10 / 100) Else TalentsHash("EleFury") = 1D
         If Form1.CallofThunder.Checked = True Then TalentsHash("CallThu") = 5 Else TalentsHash("CallThu") = 0
-        ' Stored as points. getHitValue takes one hit percent off the miss for each point.
+        ' Stored as points. getMissPercent takes one hit percent off the miss for each point.
         If Form1.ElementalPrecision.Text <> "0" Then TalentsHash("ElePrec") = CInt(Form1.ElementalPrecision.Text) Else TalentsHash("ElePrec") = 0
         ' Rank 1 stores 3 and any other nonzero rank stores 5. These are crit percents that other
         ' code compares with "3" and "5".
@@ -71,7 +71,7 @@ Public Module Other
             TalentsHash("EbonPlague") = 1
         End If
         ' Winter's Chill adds 6 crit percent. Improved Faerie Fire counts as 3 hit percent in
-        ' getHitValue.
+        ' getMissPercent.
         If Form1.WintersChill.Checked = True Then
             TalentsHash("Winters") = 6
         Else
@@ -89,25 +89,25 @@ Public Module Other
         End If
     End Sub
     ''' <summary>
-    ''' Random fight simulation. LBDamage is the clock in seconds. Each pass makes one cast, adds
+    ''' Random fight simulation. FightClock is the clock in seconds. Each pass makes one cast, adds
     ''' its cast time and latency, and the spell helpers record results in rawDamage for
     ''' parseSimulationResults.
     ''' </summary>
     Public Sub doSimulationRun()
-        Dim doChainLightings As Byte = 0
-        Dim doFlameShockd As Byte = 0
+        Dim useChainLightning As Byte = 0
+        Dim useFlameShock As Byte = 0
         Dim TotemOfTranquilAirBonus As Integer = 0
         Dim UnrelentingStormBonus As Integer = 0
         ' These strings must match the cycle selector text exactly. Any other cycle casts only
         ' Lightning Bolt.
         If CYCLE = "LB/CL" Or CYCLE = "LB/CL/LvB" Then
-            doChainLightings = 1
+            useChainLightning = 1
         End If
         If CYCLE = "LB/LvB" Or CYCLE = "LB/CL/LvB" Then
-            doFlameShockd = 1
+            useFlameShock = 1
         End If
         Dim temp As String()
-        Dim StoredHitValue As Decimal = getHitValue()
+        Dim MissPercent As Decimal = getMissPercent()
         Dim LBArray() As String = Split(Variables.Spells("LB" & StoredShamanLevel), ",")
         Dim LvBArray() As String = Split(Variables.Spells("LvB" & StoredShamanLevel), ",")
         Dim FLArray() As String = Split(Variables.Spells("FS" & StoredShamanLevel), ",")
@@ -141,18 +141,18 @@ Public Module Other
             End If
         End If
         Dim LastCLCast As Decimal = 0
-        Dim FSDamage As Decimal = 0
+        Dim LastFSCast As Decimal = 0
         Dim LastLavaBurst As Decimal = 0
         Dim LastLustCast As Decimal = 0
-        Dim ClearcastUp As Integer = 0
-        Dim Temperature As Byte = 0
-        Dim SpellCritDamage As Decimal = 1
+        Dim ClearcastCharges As Integer = 0
+        Dim ClearcastState As Byte = 0
+        Dim EleOathBonus As Decimal = 1
         ' Late-bound comparison, so 3 stored as a number matches the string "3". Rank values 3 and
         ' 5 raise crit damage by 5% and 10%.
         If TalentsHash("EleOath") = "3" Then
-            SpellCritDamage = 1.05D
+            EleOathBonus = 1.05D
         ElseIf TalentsHash("EleOath") = "5" Then
-            SpellCritDamage = 1.1D
+            EleOathBonus = 1.1D
         End If
 
         'PHASE 1 CALCULATIONS'
@@ -202,14 +202,14 @@ Public Module Other
         Dim ClearcastFS As Integer = 0
         Dim HeroismState As Byte = 0
         Dim StateIsInstant As Byte = 0
-        Dim LBDamage As Decimal = 0
+        Dim FightClock As Decimal = 0
 
         'START THE SIMULATION
-        While LBDamage <= (StoredFightLength * 60)
+        While FightClock <= (StoredFightLength * 60)
             StateIsInstant = 0
             ' HeroismState is 0 before, 1 while active and 2 after. The fade comes 40s after
             ' activation and restores the normal cast times. A "13" record marks it in the log.
-            If StoredHeroism = True And (LastLustCast + 40) < LBDamage And HeroismState = 1 Then
+            If StoredHeroism = True And (LastLustCast + 40) < FightClock And HeroismState = 1 Then
                 HeroismState = 2
                 CurrentLB = HastedLB
                 CurrentFS = HastedFSGCD
@@ -226,82 +226,82 @@ Public Module Other
                 CurrentLvB = HastedLvBP2
                 CurrentCL = HastedCLP2
                 rawDamage.Add("12")
-                LastLustCast = LBDamage
+                LastLustCast = FightClock
             End If
             ' Flame Shock ticks every 3s, measured from the last cast. LastFSTick is the offset of
             ' the last tick, and at most one tick is logged per pass. Record: 5, damage, crit
-            ' flag, Temperature, timestamp.
-            If FSTicksUp = 1 And (LastFSTick + FSDamage + 3) <= LBDamage Then
-                temp = doFlameShockDoT(FLArray(3), StoredSpellDmg, ClearcastFS, SpellCritDamage)
-                rawDamage.Add("5," & temp(0) & "," & temp(1) & "," & Temperature & "," & (FSDamage + LastFSTick + 3))
+            ' flag, ClearcastState, timestamp.
+            If FSTicksUp = 1 And (LastFSTick + LastFSCast + 3) <= FightClock Then
+                temp = doFlameShockDoT(FLArray(3), StoredSpellDmg, ClearcastFS, EleOathBonus)
+                rawDamage.Add("5," & temp(0) & "," & temp(1) & "," & ClearcastState & "," & (LastFSCast + LastFSTick + 3))
                 LastFSTick += 3
             End If
 
             ' The DoT runs out 18s after it was cast. Ticks stop and an "11" record marks the
             ' fade.
-            If doFlameShockd = 1 And FSDamage + 18 <= LBDamage And FSTicksUp = 1 Then
+            If useFlameShock = 1 And LastFSCast + 18 <= FightClock And FSTicksUp = 1 Then
                 rawDamage.Add("11")
                 FSTicksUp = 0
                 LastFSTick = 0
             End If
 
             'HANDLE FLAMESHOCK CASTING
-            If doFlameShockd = 1 And (FSDamage = 0 Or (FSDamage + 18) < LBDamage) And FSTicksUp = 0 Then
+            If useFlameShock = 1 And (LastFSCast = 0 Or (LastFSCast + 18) < FightClock) And FSTicksUp = 0 Then
                 FlameShockUp = 1
-                If Temperature = 1 Then
+                If ClearcastState = 1 Then
                     ClearcastFS = 1
                 Else
                     ClearcastFS = 0
                 End If
-                doFlameShock(StoredHitValue, LBDamage, ClearcastUp, Temperature, FSTicksUp, SpellCritDamage, FLArray(0), FLArray(1))
-                FSDamage = LBDamage
-                LBDamage = LBDamage + CurrentFS
+                doFlameShock(MissPercent, FightClock, ClearcastCharges, ClearcastState, FSTicksUp, EleOathBonus, FLArray(0), FLArray(1))
+                LastFSCast = FightClock
+                FightClock = FightClock + CurrentFS
                 StateIsInstant = 1
 
                 'HANDLES FLAMESHOCK REUPS DURING THE DOT COOLDOWN
-            ElseIf doFlameShockd = 1 And FSTicksUp = 0 And FSDamage + DoTSpellLength <= LBDamage Then
-                If Temperature = 1 Then
+            ElseIf useFlameShock = 1 And FSTicksUp = 0 And LastFSCast + DoTSpellLength <= FightClock Then
+                If ClearcastState = 1 Then
                     ClearcastFS = 1
                 Else
                     ClearcastFS = 0
                 End If
-                doFlameShock(StoredHitValue, LBDamage, ClearcastUp, Temperature, FSTicksUp, SpellCritDamage, FLArray(0), FLArray(1))
-                FSDamage = LBDamage
-                LBDamage = LBDamage + CurrentFS
+                doFlameShock(MissPercent, FightClock, ClearcastCharges, ClearcastState, FSTicksUp, EleOathBonus, FLArray(0), FLArray(1))
+                LastFSCast = FightClock
+                FightClock = FightClock + CurrentFS
                 StateIsInstant = 1
 
                 'HANDLE LAVABURST CASTING
-            ElseIf doFlameShockd = 1 And (LastLavaBurst = 0 Or (LastLavaBurst + 8) <= LBDamage) Then
-                doLavaBurst(StoredHitValue, LBDamage, ClearcastUp, Temperature, FSTicksUp, SpellCritDamage, LvBArray(0), LvBArray(1))
-                LBDamage += CurrentLvB
-                LastLavaBurst = LBDamage
+            ElseIf useFlameShock = 1 And (LastLavaBurst = 0 Or (LastLavaBurst + 8) <= FightClock) Then
+                doLavaBurst(MissPercent, FightClock, ClearcastCharges, ClearcastState, FSTicksUp, EleOathBonus, LvBArray(0), LvBArray(1))
+                FightClock += CurrentLvB
+                LastLavaBurst = FightClock
 
                 'HANDLE CHAIN LIGHTNING CASTING'
-            ElseIf doChainLightings = 1 And (LastCLCast = 0 Or (LastCLCast + gcd) <= LBDamage) Then
-                doChainLightning(StoredHitValue, 3, LBDamage, ClearcastUp, Temperature, SpellCritDamage, CLArray(0), CLArray(1), UnrelentingStormBonus)
-                LBDamage += CurrentCL
-                LastCLCast = LBDamage
+            ElseIf useChainLightning = 1 And (LastCLCast = 0 Or (LastCLCast + gcd) <= FightClock) Then
+                doChainLightning(MissPercent, 3, FightClock, ClearcastCharges, ClearcastState, EleOathBonus, CLArray(0), CLArray(1), UnrelentingStormBonus)
+                FightClock += CurrentCL
+                LastCLCast = FightClock
                 ' The overload roll succeeds when 1 to 100 is at or below the rank value: 33 gives
                 ' a 33% chance.
                 If TalentsHash("LightOver") <> 0 Then
                     Dim DaRandomNumber As Integer = RandomNumber(1, 100)
-                    If DaRandomNumber <= CInt(TalentsHash("LightOver")) Then doChainLightning(StoredHitValue, 4, LBDamage, ClearcastUp, Temperature, SpellCritDamage, CLArray(0), CLArray(1), UnrelentingStormBonus)
+                    If DaRandomNumber <= CInt(TalentsHash("LightOver")) Then doChainLightning(MissPercent, 4, FightClock, ClearcastCharges, ClearcastState, EleOathBonus, CLArray(0), CLArray(1), UnrelentingStormBonus)
                 End If
 
                 'HANDLE LIGHTNING BOLT CASTING'
             Else
-                doLightningBolt(StoredHitValue, 0, LBDamage, ClearcastUp, Temperature, SpellCritDamage, LBArray(0), LBArray(1), UnrelentingStormBonus)
-                LBDamage += CurrentLB
+                doLightningBolt(MissPercent, 0, FightClock, ClearcastCharges, ClearcastState, EleOathBonus, LBArray(0), LBArray(1), UnrelentingStormBonus)
+                FightClock += CurrentLB
                 If TalentsHash("LightOver") <> 0 Then
                     Dim DaRandomNumber As Integer = RandomNumber(1, 100)
-                    If DaRandomNumber <= CInt(TalentsHash("LightOver")) Then doLightningBolt(StoredHitValue, 4, LBDamage, ClearcastUp, Temperature, SpellCritDamage, LBArray(0), LBArray(1), UnrelentingStormBonus)
+                    If DaRandomNumber <= CInt(TalentsHash("LightOver")) Then doLightningBolt(MissPercent, 4, FightClock, ClearcastCharges, ClearcastState, EleOathBonus, LBArray(0), LBArray(1), UnrelentingStormBonus)
                 End If
             End If
             ' Flame Shock is instant, so it adds the instant latency instead of the cast latency.
             If StateIsInstant = 1 Then
-                LBDamage += StoredInstantLatency
+                FightClock += StoredInstantLatency
             Else
-                LBDamage += StoredLatency
+                FightClock += StoredLatency
             End If
         End While
     End Sub
@@ -312,25 +312,25 @@ Public Module Other
     ''' read by fixed index, so the field order must not change.
     ''' </summary>
     Public Sub doModelRun()
-        Dim doChainLightings As Byte = 0
-        Dim doFlameShockd As Byte = 0
-        Dim clnd, FSDamage, LBDamage As Decimal
+        Dim useChainLightning As Byte = 0
+        Dim useFlameShock As Byte = 0
+        Dim LastCLCast, LastFSCast, FightClock As Decimal
         Dim TotalFightDamage As Decimal
         Dim LastLavaBurst As Decimal
         Dim TotemOfTranquilAirBonus As Integer = 0
         Dim UnrelentingStormBonus As Integer = 0
         If CYCLE = "LB/CL" Or CYCLE = "LB/CL/LvB" Then
-            doChainLightings = 1
+            useChainLightning = 1
         End If
         If CYCLE = "LB/LvB" Or CYCLE = "LB/CL/LvB" Then
-            doFlameShockd = 1
+            useFlameShock = 1
         End If
 
-        'GET THE HIT VALUE
-        Dim HitChance As Decimal = getHitValue()
-        ' getHitValue returns the miss percentage, so this holds the hit fraction: a miss of 4
+        'GET THE MISS PERCENT
+        Dim MissPercent As Decimal = getMissPercent()
+        ' getMissPercent returns the miss percentage, so this holds the hit fraction: a miss of 4
         ' gives 0.96. parseModelResults multiplies it by 100 and shows it as the hit rate.
-        Dim MissChance As Decimal = (100 - HitChance) / 100
+        Dim HitFraction As Decimal = (100 - MissPercent) / 100
 
         'GET CRIT PERCENT
         Dim CritPct As Decimal = StoredCritPerc + TalentsHash("CallThu") + TalentsHash("Winters") + TalentsHash("EleOath")
@@ -418,11 +418,11 @@ Public Module Other
         End If
 
         Dim FightLengthS As Decimal = StoredFightLength * 60
-        LBDamage = 0
+        FightClock = 0
         TotalFightDamage = 0
-        FSDamage = 0
+        LastFSCast = 0
         LastLavaBurst = 0
-        clnd = 0
+        LastCLCast = 0
         Dim LustCast As Decimal = 0
         Dim damage(5) As Integer
         Dim casts(5) As Integer
@@ -431,18 +431,18 @@ Public Module Other
         Dim LastFSTick As Decimal = 0
         Dim HeroismState As Byte = 0
         Dim TotalLatency As Decimal = 0
-        Dim lavaGate As Byte = 0
+        Dim StateIsInstant As Byte = 0
 
         'DEFINE ALL THE THINGS'
-        Dim fsavgdamage As Integer = Spells.doFlameShockModel(FlArray(2), CritMult, MissChance, OathBurstChance)
-        Dim lbavgdamage As Integer = Spells.doLavaBurstModel(LvBArray(2), CritMult, MissChance, OathBurstChance)
-        Dim clavgdamage As Integer = Spells.doChainLightningModel(CLArray(2), CritMult, MissChance, OathBurstChance, UnrelentingStormBonus)
-        Dim lblavgdamage As Integer = Spells.doLightningBoltModel(LBArray(2), CritMult, MissChance, OathBurstChance, UnrelentingStormBonus)
+        Dim fsavgdamage As Integer = Spells.doFlameShockModel(FlArray(2), CritMult, HitFraction, OathBurstChance)
+        Dim lbavgdamage As Integer = Spells.doLavaBurstModel(LvBArray(2), CritMult, HitFraction, OathBurstChance)
+        Dim clavgdamage As Integer = Spells.doChainLightningModel(CLArray(2), CritMult, HitFraction, OathBurstChance, UnrelentingStormBonus)
+        Dim lblavgdamage As Integer = Spells.doLightningBoltModel(LBArray(2), CritMult, HitFraction, OathBurstChance, UnrelentingStormBonus)
         Dim fsdotavgdamage As Integer = Spells.doFlameShockDoTModel(FlArray(3), StoredSpellDmg, CritMult)
 
-        While LBDamage <= FightLengthS
-            lavaGate = 0
-            If StoredHeroism = True And (LustCast + 40) < LBDamage And HeroismState = 1 Then
+        While FightClock <= FightLengthS
+            StateIsInstant = 0
+            If StoredHeroism = True And (LustCast + 40) < FightClock And HeroismState = 1 Then
                 HeroismState = 2
                 CurLB = HastedLB
                 CurFS = HastedFS
@@ -457,59 +457,59 @@ Public Module Other
                 CurFS = HastedFSp2
                 CurLvB = HastedLvBp2
                 CurCL = HastedCLp2
-                LustCast = LBDamage
+                LustCast = FightClock
                 CurFL = HastedFLp2
                 CurFLDoT = HastedFLDoTp2
             End If
             ' At most one DoT tick is counted per pass. The interval is the hasted duration
             ' divided by 6.
-            If FLCast = 1 And (LastFSTick + FSDamage + CurFLDoT) <= LBDamage Then
+            If FLCast = 1 And (LastFSTick + LastFSCast + CurFLDoT) <= FightClock Then
                 casts(5) += 1
                 damage(5) += fsdotavgdamage
                 LastFSTick = LastFSTick + CurFLDoT
             End If
-            If doFlameShockd = 1 And (FSDamage + CurFL) <= LBDamage And FLCast = 1 Then
+            If useFlameShock = 1 And (LastFSCast + CurFL) <= FightClock And FLCast = 1 Then
                 FLCast = 0
                 LastFSTick = 0
             End If
             ' Flame Shock is applied only when no DoT is running and the GCD still fits in the
-            ' fight. lavaGate marks the cast as instant so the instant latency is added below.
-            If doFlameShockd = 1 And (FSDamage = 0 Or (FSDamage + CurFL) <= LBDamage) And FLCast = 0 And (LBDamage + CurFS) < FightLengthS Then
+            ' fight. StateIsInstant marks the cast as instant so the instant latency is added below.
+            If useFlameShock = 1 And (LastFSCast = 0 Or (LastFSCast + CurFL) <= FightClock) And FLCast = 0 And (FightClock + CurFS) < FightLengthS Then
                 FlameShockUp = 1
                 damage(2) += fsavgdamage
-                FSDamage = LBDamage
-                LBDamage = LBDamage + CurFS
+                LastFSCast = FightClock
+                FightClock = FightClock + CurFS
                 casts(2) += 1
                 FLCast = 1
-                lavaGate = 1
-            ElseIf doFlameShockd = 1 And (LastLavaBurst = 0 Or (LastLavaBurst + 8) <= LBDamage) And (LBDamage + CurLvB) < FightLengthS Then
+                StateIsInstant = 1
+            ElseIf useFlameShock = 1 And (LastLavaBurst = 0 Or (LastLavaBurst + 8) <= FightClock) And (FightClock + CurLvB) < FightLengthS Then
                 damage(3) += lbavgdamage
-                LBDamage = LBDamage + CurLvB
-                LastLavaBurst = LBDamage
+                FightClock = FightClock + CurLvB
+                LastLavaBurst = FightClock
                 casts(3) += 1
-            ElseIf doChainLightings = 1 And (clnd = 0 Or (clnd + Gcd) <= LBDamage) And (LBDamage + CurCL) < FightLengthS Then
+            ElseIf useChainLightning = 1 And (LastCLCast = 0 Or (LastCLCast + Gcd) <= FightClock) And (FightClock + CurCL) < FightLengthS Then
                 damage(1) += clavgdamage
-                LBDamage = LBDamage + CurCL
-                clnd = LBDamage
+                FightClock = FightClock + CurCL
+                LastCLCast = FightClock
                 casts(1) += 1
-            ElseIf (LBDamage + CurLB) < FightLengthS Then
+            ElseIf (FightClock + CurLB) < FightLengthS Then
                 damage(0) += lblavgdamage
-                LBDamage = LBDamage + CurLB
+                FightClock = FightClock + CurLB
                 casts(0) += 1
             End If
             ' The run ends once another Lightning Bolt would reach or overrun the end of the fight.
             ' The leftover seconds count as idle time, and the clock is pinned to the fight length,
             ' so field 0 then equals field 3.
-            If LBDamage + CurLB >= FightLengthS Then
-                TotalLatency += (FightLengthS - LBDamage)
-                LBDamage = FightLengthS
+            If FightClock + CurLB >= FightLengthS Then
+                TotalLatency += (FightLengthS - FightClock)
+                FightClock = FightLengthS
                 Exit While
             End If
-            If lavaGate = 1 Then
-                LBDamage = LBDamage + StoredInstantLatency
+            If StateIsInstant = 1 Then
+                FightClock = FightClock + StoredInstantLatency
                 TotalLatency += StoredInstantLatency
             Else
-                LBDamage = LBDamage + StoredLatency
+                FightClock = FightClock + StoredLatency
                 TotalLatency += StoredLatency
             End If
         End While
@@ -523,7 +523,7 @@ Public Module Other
         ' Fields: 0 end clock, 1 crit %, 2 hit fraction, 3 fight seconds, 4-6 LB damage/casts/cast
         ' time, 7-9 CL damage/casts/cast time, 10-11 FS damage/casts, 12-14 LvB damage/casts/cast
         ' time, 15-16 overload damage/count, 17-18 DoT damage/ticks, 19 idle seconds.
-        rawDamage.Add(LBDamage & "," & CritPct & "," & MissChance & "," & FightLengthS & "," & damage(0) & "," & casts(0) & "," & CurLB & "," & damage(1) & "," & casts(1) & "," & CurCL & "," & damage(2) & "," & casts(2) & "," & damage(3) & "," & casts(3) & "," & CurLvB & "," & damage(4) & "," & casts(4) & "," & damage(5) & "," & casts(5) & "," & TotalLatency)
+        rawDamage.Add(FightClock & "," & CritPct & "," & HitFraction & "," & FightLengthS & "," & damage(0) & "," & casts(0) & "," & CurLB & "," & damage(1) & "," & casts(1) & "," & CurCL & "," & damage(2) & "," & casts(2) & "," & damage(3) & "," & casts(3) & "," & CurLvB & "," & damage(4) & "," & casts(4) & "," & damage(5) & "," & casts(5) & "," & TotalLatency)
     End Sub
     ''' <summary>
     ''' The Static generator is created once and shared by every call, so rapid calls do not restart
@@ -566,7 +566,7 @@ Public Module Other
         Dim ImpMoonkinFactor As Decimal
         Dim Herofactor As Decimal
         Dim HasteFactor As Decimal
-        Dim TempWrath As Object
+        Dim TotalHasteRating As Object
         Dim TotalHasteFactor As Decimal
         Dim final As Decimal
 
@@ -587,8 +587,8 @@ Public Module Other
         ' The rating lookup only runs when there is haste. With both values at zero the factor
         ' stays exactly 1.
         If StoredHasteRate <> "0" Or extraHaste <> 0 Then
-            TempWrath = StoredHasteRate + extraHaste
-            HasteFactor = Math.Round((TempWrath / Ratings("Haste" & StoredShamanLevel)), 3)
+            TotalHasteRating = StoredHasteRate + extraHaste
+            HasteFactor = Math.Round((TotalHasteRating / Ratings("Haste" & StoredShamanLevel)), 3)
             HasteFactor = (HasteFactor / 100) + 1
         End If
 
@@ -604,7 +604,7 @@ Public Module Other
     ''' Level 80, mob value 3, 5 Elemental Precision, 200 rating: 17 × 26.23 = 445.91, minus 131.15,
     ''' minus 200, gives 114.76, and 114.76 / 26.23 gives 4.38.
     ''' </summary>
-    Public Function getHitValue() As Decimal
+    Public Function getMissPercent() As Decimal
         Dim missfactor As Decimal
         missfactor = 0
         ' Drops the first character of the mob level text and reads the rest as 0 to 3. Any other
@@ -642,8 +642,7 @@ Public Module Other
         Dim hitpercent As Decimal = 100 - CDec(misspercent)
         If hitpercent < 100 Then
             Static RandomNumberGenerator As New Random
-            Dim RN As Decimal = Math.Round(RandomNumberGenerator.NextDouble, 4) * (CDbl(100))
-            RN = Math.Round(RandomNumberGenerator.NextDouble, 4) * (CDbl(100))
+            Dim RN As Decimal = Math.Round(RandomNumberGenerator.NextDouble, 4) * 100
             If RN > hitpercent Then
                 returnedVal = 0
             Else
@@ -890,9 +889,7 @@ Public Module Other
     ''' </summary>
     Public Function parseTenResults()
         Dim ret As String = ""
-        Dim tenMainArr() As String
-        Dim i As Integer = 0
-        tenMainArr = Split(rawDamage(i).ToString, ",")
+        Dim tenMainArr() As String = Split(rawDamage(0).ToString, ",")
         ret = Math.Round(CInt(tenMainArr(4)) + CInt(tenMainArr(7)) + CInt(tenMainArr(10)) + CInt(tenMainArr(12)) + CInt(tenMainArr(15)) + CInt(tenMainArr(17))) / (CDbl(tenMainArr(0)))
         Return ret
     End Function

@@ -214,15 +214,15 @@ Module Spells
         Dim dotcrit As Decimal = 0
         Dim elefuryadd As Decimal
         Dim critmult As Decimal
-        Dim stormeatfire As Integer
+        Dim stormearthfire As Integer
         Dim dotmod As Integer
 
         ' The Integer target rounds the share, so 1000 / 6 = 166.67 becomes 167.
         dottick = fsdotav / 6
         ' Each StormEarthFire point adds 20% of dmgbonus. Three points on 1000 give 600, so the
         ' coefficient applies to 1600.
-        stormeatfire = dmgbonus * ((CInt(TalentsHash("StormEarthFire")) * 20) / 100)
-        dotmod = (dmgbonus + stormeatfire) * CDec(Coefficients("FSDoT"))
+        stormearthfire = dmgbonus * ((CInt(TalentsHash("StormEarthFire")) * 20) / 100)
+        dotmod = (dmgbonus + stormearthfire) * CDec(Coefficients("FSDoT"))
         critdmg = dottick * (CDec(TalentsHash("Concuss")) - 1)
         mydamage = dottick + critdmg + dotmod
         ' The clearcasting bonus is applied before the crit roll, so a crit tick scales the
@@ -311,14 +311,14 @@ Module Spells
         Dim dottick As Integer
         Dim elefuryadd As Decimal
         Dim critmult As Decimal
-        Dim stormeatfire As Integer
+        Dim stormearthfire As Integer
         Dim dotmod As Integer
 
         critmult = 0.5
         mydamage = 0
         dottick = fsdotav / 6
-        stormeatfire = dmgbonus * ((CInt(TalentsHash("StormEarthFire")) * 20) / 100)
-        dotmod = (dmgbonus + stormeatfire) * CDec(Coefficients("FSDoT"))
+        stormearthfire = dmgbonus * ((CInt(TalentsHash("StormEarthFire")) * 20) / 100)
+        dotmod = (dmgbonus + stormearthfire) * CDec(Coefficients("FSDoT"))
         critdmg = dottick * (CDec(TalentsHash("Concuss")) - 1)
         mydamage = dottick + critdmg + dotmod
         If StoredMetaCrit = 1 Then critmult = 0.545
@@ -351,20 +351,20 @@ Module Spells
     ''' clearcasting, for the stored level, talents and gear.
     ''' </summary>
     Public Function doLightningBoltStat()
-        Dim dspspellcrit As Decimal
-        Dim dspmydamhi As Integer
-        Dim dspmydamlo As Integer
-        Dim dspmydamabhi As Integer
-        Dim dspmydamablo As Integer
+        Dim dspccmult As Decimal
+        Dim dspcritlowcc As Integer
+        Dim dspcrithighcc As Integer
+        Dim dsphighcc As Integer
+        Dim dsphigh As Integer
         Dim dspcritmod As Decimal
-        Dim dspcritmydamhi As Decimal
-        Dim dspcritmydamlo As Decimal
-        Dim dspmydamhib As Integer
-        Dim dspmydamlob As Integer
+        Dim dspcritlow As Decimal
+        Dim dspcrithigh As Decimal
+        Dim dsplowcc As Integer
+        Dim dsplow As Integer
         Dim dspoutput As String = ""
         ' The Spells entry must hold at least two comma-separated numbers, low then high base
-        ' damage, or dsptemp(1) fails.
-        Dim dsptemp() As String = Split(CType(Variables.Spells("LB" & StoredShamanLevel), String), ",")
+        ' damage, or dspbase(1) fails.
+        Dim dspbase() As String = Split(Variables.Spells("LB" & StoredShamanLevel), ",")
         Dim relicdmg As Integer = 0
         If CurrentGear("Relic") <> "" Then
             ' If the relic text contains both ids, the later check wins and the bonus is 55.
@@ -375,93 +375,92 @@ Module Spells
                 relicdmg = 55
             End If
         End If
-        dspmydamlob = dsptemp(0) + ((StoredSpellDmg + relicdmg) * Coefficients("LB"))
-        dspmydamablo = dsptemp(1) + ((StoredSpellDmg + relicdmg) * Coefficients("LB"))
-        dspmydamlob = dspmydamlob * (TalentsHash("Concuss") + StoredGoLBCheck)
-        dspmydamablo = dspmydamablo * (TalentsHash("Concuss") + StoredGoLBCheck)
+        dsplow = dspbase(0) + ((StoredSpellDmg + relicdmg) * Coefficients("LB"))
+        dsphigh = dspbase(1) + ((StoredSpellDmg + relicdmg) * Coefficients("LB"))
+        dsplow = dsplow * (TalentsHash("Concuss") + StoredGoLBCheck)
+        dsphigh = dsphigh * (TalentsHash("Concuss") + StoredGoLBCheck)
         dspcritmod = 0.5
         If StoredMetaCrit = 1 Then dspcritmod = 0.545
         dspcritmod = dspcritmod * TalentsHash("EleFury")
         ' Crit figures are rounded once here and then kept as Decimal, while the normal figures
-        ' are Integers that round after each multiply. dspcritmydamhi holds the crit of the low
-        ' end and dspcritmydamlo the crit of the high end.
-        dspcritmydamhi = Math.Round((dspmydamlob * dspcritmod) + dspmydamlob, 0)
-        dspcritmydamlo = Math.Round((dspmydamablo * dspcritmod) + dspmydamablo, 0)
-        dspmydamlob = dspmydamlob * TalentsHash("CurseOE")
-        dspmydamlob = dspmydamlob * TalentsHash("EbonPlague")
-        dspmydamablo = dspmydamablo * TalentsHash("CurseOE")
-        dspmydamablo = dspmydamablo * TalentsHash("EbonPlague")
-        dspcritmydamhi = dspcritmydamhi * TalentsHash("CurseOE")
-        dspcritmydamhi = dspcritmydamhi * TalentsHash("EbonPlague")
-        dspcritmydamlo = dspcritmydamlo * TalentsHash("CurseOE")
-        dspcritmydamlo = dspcritmydamlo * TalentsHash("EbonPlague")
-        dspspellcrit = 1
+        ' are Integers that round after each multiply.
+        dspcritlow = Math.Round((dsplow * dspcritmod) + dsplow, 0)
+        dspcrithigh = Math.Round((dsphigh * dspcritmod) + dsphigh, 0)
+        dsplow = dsplow * TalentsHash("CurseOE")
+        dsplow = dsplow * TalentsHash("EbonPlague")
+        dsphigh = dsphigh * TalentsHash("CurseOE")
+        dsphigh = dsphigh * TalentsHash("EbonPlague")
+        dspcritlow = dspcritlow * TalentsHash("CurseOE")
+        dspcritlow = dspcritlow * TalentsHash("EbonPlague")
+        dspcrithigh = dspcrithigh * TalentsHash("CurseOE")
+        dspcrithigh = dspcrithigh * TalentsHash("EbonPlague")
+        dspccmult = 1
         ' Only EleOath "3" and "5" give a clearcasting multiplier (1.05 and 1.1). Any other value
         ' shows the same numbers with CC up.
         If TalentsHash("EleOath") = "3" Then
-            dspspellcrit = 1.05
+            dspccmult = 1.05
         ElseIf TalentsHash("EleOath") = "5" Then
-            dspspellcrit = 1.1
+            dspccmult = 1.1
         End If
-        dspmydamhib = dspmydamlob * dspspellcrit
-        dspmydamabhi = dspmydamablo * dspspellcrit
-        dspmydamhi = dspcritmydamhi * dspspellcrit
-        dspmydamlo = dspcritmydamlo * dspspellcrit
-        dspoutput = "Lightning Bolt Damage: " & dspmydamlob & " - " & dspmydamablo & " (With CC up: " & dspmydamhib & " - " & dspmydamabhi & ")" & vbCrLf
-        dspoutput = dspoutput & "Lightning Bolt Crit Damage: " & dspcritmydamhi & " - " & dspcritmydamlo & " (With CC up: " & dspmydamhi & " - " & dspmydamlo & ")" & vbCrLf
+        dsplowcc = dsplow * dspccmult
+        dsphighcc = dsphigh * dspccmult
+        dspcritlowcc = dspcritlow * dspccmult
+        dspcrithighcc = dspcrithigh * dspccmult
+        dspoutput = "Lightning Bolt Damage: " & dsplow & " - " & dsphigh & " (With CC up: " & dsplowcc & " - " & dsphighcc & ")" & vbCrLf
+        dspoutput = dspoutput & "Lightning Bolt Crit Damage: " & dspcritlow & " - " & dspcrithigh & " (With CC up: " & dspcritlowcc & " - " & dspcrithighcc & ")" & vbCrLf
         Return dspoutput
     End Function
 
     Public Function doLavaBurstStat()
-        Dim dspspellcrit As Decimal
-        Dim dspmydamhi As Integer
-        Dim dspmydamlo As Integer
-        Dim dspmydamabhi As Integer
-        Dim dspmydamablo As Integer
+        Dim dspccmult As Decimal
+        Dim dspcritlowcc As Integer
+        Dim dspcrithighcc As Integer
+        Dim dsphighcc As Integer
+        Dim dsphigh As Integer
         Dim dspcritmod As Decimal
-        Dim dspcritmydamhi As Decimal
-        Dim dspcritmydamlo As Decimal
-        Dim dspmydamhib As Integer
-        Dim dspmydamlob As Integer
+        Dim dspcritlow As Decimal
+        Dim dspcrithigh As Decimal
+        Dim dsplowcc As Integer
+        Dim dsplow As Integer
         Dim dspoutput As String = ""
-        Dim dsptemp() As String = Split(CType(Variables.Spells("LvB" & StoredShamanLevel), String), ",")
+        Dim dspbase() As String = Split(Variables.Spells("LvB" & StoredShamanLevel), ",")
         If CurrentGear("Relic") <> "" Then
             If CurrentGear("Relic").ToString().Contains("38361") Then 'If the player has the appropriate relic equipped, adding the bonus
                 ' The text is added as a number and stored back as text, so "1000" becomes "1121".
-                dsptemp(0) = dsptemp(0) + 121
-                dsptemp(1) = dsptemp(1) + 121
+                dspbase(0) = dspbase(0) + 121
+                dspbase(1) = dspbase(1) + 121
             End If
         End If
-        dspmydamlob = dsptemp(0) + (StoredSpellDmg * Coefficients("LvB"))
-        dspmydamablo = dsptemp(1) + (StoredSpellDmg * Coefficients("LvB"))
-        dspmydamlob = dspmydamlob * (TalentsHash("Concuss") + TalentsHash("CallFla"))
-        dspmydamablo = dspmydamablo * (TalentsHash("Concuss") + TalentsHash("CallFla"))
+        dsplow = dspbase(0) + (StoredSpellDmg * Coefficients("LvB"))
+        dsphigh = dspbase(1) + (StoredSpellDmg * Coefficients("LvB"))
+        dsplow = dsplow * (TalentsHash("Concuss") + TalentsHash("CallFla"))
+        dsphigh = dsphigh * (TalentsHash("Concuss") + TalentsHash("CallFla"))
         dspcritmod = 0.5
         If StoredMetaCrit = 1 Then dspcritmod = 0.545
         ' LavaFlo adds to EleFury here, so Lava Burst crits gain more than the other spells.
         dspcritmod = dspcritmod * (TalentsHash("EleFury") + TalentsHash("LavaFlo"))
-        dspcritmydamhi = Math.Round((dspmydamlob * dspcritmod) + dspmydamlob, 0)
-        dspcritmydamlo = Math.Round((dspmydamablo * dspcritmod) + dspmydamablo, 0)
-        dspmydamlob = dspmydamlob * TalentsHash("CurseOE")
-        dspmydamlob = dspmydamlob * TalentsHash("EbonPlague")
-        dspmydamablo = dspmydamablo * TalentsHash("CurseOE")
-        dspmydamablo = dspmydamablo * TalentsHash("EbonPlague")
-        dspcritmydamhi = dspcritmydamhi * TalentsHash("CurseOE")
-        dspcritmydamhi = dspcritmydamhi * TalentsHash("EbonPlague")
-        dspcritmydamlo = dspcritmydamlo * TalentsHash("CurseOE")
-        dspcritmydamlo = dspcritmydamlo * TalentsHash("EbonPlague")
-        dspspellcrit = 1
+        dspcritlow = Math.Round((dsplow * dspcritmod) + dsplow, 0)
+        dspcrithigh = Math.Round((dsphigh * dspcritmod) + dsphigh, 0)
+        dsplow = dsplow * TalentsHash("CurseOE")
+        dsplow = dsplow * TalentsHash("EbonPlague")
+        dsphigh = dsphigh * TalentsHash("CurseOE")
+        dsphigh = dsphigh * TalentsHash("EbonPlague")
+        dspcritlow = dspcritlow * TalentsHash("CurseOE")
+        dspcritlow = dspcritlow * TalentsHash("EbonPlague")
+        dspcrithigh = dspcrithigh * TalentsHash("CurseOE")
+        dspcrithigh = dspcrithigh * TalentsHash("EbonPlague")
+        dspccmult = 1
         If TalentsHash("EleOath") = "3" Then
-            dspspellcrit = 1.05
+            dspccmult = 1.05
         ElseIf TalentsHash("EleOath") = "5" Then
-            dspspellcrit = 1.1
+            dspccmult = 1.1
         End If
-        dspmydamhib = dspmydamlob * dspspellcrit
-        dspmydamabhi = dspmydamablo * dspspellcrit
-        dspmydamhi = dspcritmydamhi * dspspellcrit
-        dspmydamlo = dspcritmydamlo * dspspellcrit
-        dspoutput = "Lava Burst Damage: " & dspmydamlob & " - " & dspmydamablo & " (With CC up: " & dspmydamhib & " - " & dspmydamabhi & ")" & vbCrLf
-        dspoutput = dspoutput & "Lava Burst Crit Damage: " & dspcritmydamhi & " - " & dspcritmydamlo & " (With CC up: " & dspmydamhi & " - " & dspmydamlo & ")" & vbCrLf
+        dsplowcc = dsplow * dspccmult
+        dsphighcc = dsphigh * dspccmult
+        dspcritlowcc = dspcritlow * dspccmult
+        dspcrithighcc = dspcrithigh * dspccmult
+        dspoutput = "Lava Burst Damage: " & dsplow & " - " & dsphigh & " (With CC up: " & dsplowcc & " - " & dsphighcc & ")" & vbCrLf
+        dspoutput = dspoutput & "Lava Burst Crit Damage: " & dspcritlow & " - " & dspcrithigh & " (With CC up: " & dspcritlowcc & " - " & dspcrithighcc & ")" & vbCrLf
         Return dspoutput
     End Function
 
