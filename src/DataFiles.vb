@@ -173,98 +173,98 @@ Module DataFiles
 
                 Try
                     If UBound(CharSaveFile) >= 4 Then
-                        Dim arrGearSets() As String = Split(CharSaveFile(4).Replace(" ", ""), ".")
+                        Dim SetSections() As String = Split(CharSaveFile(4).Replace(" ", ""), ".")
 
-                        Dim newset1(), newset2(), newset3() As String
-                        newset1 = Split(arrGearSets(0), ",")
-                        newset2 = Split(arrGearSets(1), ",")
-                        newset3 = Split(arrGearSets(2), ",")
+                        Dim GearIds(), GemIds(), EnchantIds() As String
+                        GearIds = Split(SetSections(0), ",")
+                        GemIds = Split(SetSections(1), ",")
+                        EnchantIds = Split(SetSections(2), ",")
 
                         ' The current set is stored under its name here. SaveCharacterData skips
                         ' that key when writing the extra set lines, so this set is not written
                         ' twice.
-                        GearSetHash(newset1(0)) = CharSaveFile(4)
-                        Form1.SetCombo.Text = newset1(0)
-                        Form1.SetCombo.Items.Add(newset1(0))
-                        ' The slot order here must match the save order exactly. newset1(1) to
-                        ' newset1(17) follow Head through Trinket2, while the gem and enchant
+                        GearSetHash(GearIds(0)) = CharSaveFile(4)
+                        Form1.SetCombo.Text = GearIds(0)
+                        Form1.SetCombo.Items.Add(GearIds(0))
+                        ' The slot order here must match the save order exactly. GearIds(1) to
+                        ' GearIds(17) follow Head through Trinket2, while the gem and enchant
                         ' parts run from index 0 to 16.
-                        Form1.HeadCombo.Text = getItemNameFromId(newset1(1))
+                        Form1.HeadCombo.Text = getItemNameFromId(GearIds(1))
                         getItemfromTextbox("Head", Form1.HeadCombo.Text)
-                        Form1.NeckCombo.Text = getItemNameFromId(newset1(2))
+                        Form1.NeckCombo.Text = getItemNameFromId(GearIds(2))
                         getItemfromTextbox("Neck", Form1.NeckCombo.Text)
-                        Form1.ShouldersCombo.Text = getItemNameFromId(newset1(3))
+                        Form1.ShouldersCombo.Text = getItemNameFromId(GearIds(3))
                         getItemfromTextbox("Shoulder", Form1.ShouldersCombo.Text)
-                        Form1.BackCombo.Text = getItemNameFromId(newset1(4))
+                        Form1.BackCombo.Text = getItemNameFromId(GearIds(4))
                         getItemfromTextbox("Back", Form1.BackCombo.Text)
-                        Form1.ChestCombo.Text = getItemNameFromId(newset1(5))
+                        Form1.ChestCombo.Text = getItemNameFromId(GearIds(5))
                         getItemfromTextbox("Chest", Form1.ChestCombo.Text)
-                        Form1.WristCombo.Text = getItemNameFromId(newset1(6))
+                        Form1.WristCombo.Text = getItemNameFromId(GearIds(6))
                         getItemfromTextbox("Wrist", Form1.WristCombo.Text)
-                        Form1.MainHandCombo.Text = getItemNameFromId(newset1(7))
+                        Form1.MainHandCombo.Text = getItemNameFromId(GearIds(7))
                         getItemfromTextbox("MainHand", Form1.MainHandCombo.Text)
-                        Form1.OffHandCombo.Text = getItemNameFromId(newset1(8))
+                        Form1.OffHandCombo.Text = getItemNameFromId(GearIds(8))
                         getItemfromTextbox("OffHand", Form1.OffHandCombo.Text)
-                        Form1.RelicCombo.Text = getItemNameFromId(newset1(9))
+                        Form1.RelicCombo.Text = getItemNameFromId(GearIds(9))
                         getItemfromTextbox("Relic", Form1.RelicCombo.Text)
-                        Form1.HandsCombo.Text = getItemNameFromId(newset1(10))
+                        Form1.HandsCombo.Text = getItemNameFromId(GearIds(10))
                         getItemfromTextbox("Hands", Form1.HandsCombo.Text)
-                        Form1.WaistCombo.Text = getItemNameFromId(newset1(11))
+                        Form1.WaistCombo.Text = getItemNameFromId(GearIds(11))
                         getItemfromTextbox("Waist", Form1.WaistCombo.Text)
-                        Form1.LegsCombo.Text = getItemNameFromId(newset1(12))
+                        Form1.LegsCombo.Text = getItemNameFromId(GearIds(12))
                         getItemfromTextbox("Legs", Form1.LegsCombo.Text)
-                        Form1.FeetCombo.Text = getItemNameFromId(newset1(13))
+                        Form1.FeetCombo.Text = getItemNameFromId(GearIds(13))
                         getItemfromTextbox("Feet", Form1.FeetCombo.Text)
-                        Form1.Finger1Combo.Text = getItemNameFromId(newset1(14))
+                        Form1.Finger1Combo.Text = getItemNameFromId(GearIds(14))
                         getItemfromTextbox("Finger1", Form1.Finger1Combo.Text)
-                        Form1.Finger2Combo.Text = getItemNameFromId(newset1(15))
+                        Form1.Finger2Combo.Text = getItemNameFromId(GearIds(15))
                         getItemfromTextbox("Finger2", Form1.Finger2Combo.Text)
-                        Form1.Trinket1Combo.Text = getItemNameFromId(newset1(16))
+                        Form1.Trinket1Combo.Text = getItemNameFromId(GearIds(16))
                         getItemfromTextbox("Trinket1", Form1.Trinket1Combo.Text)
-                        Form1.Trinket2Combo.Text = getItemNameFromId(newset1(17))
+                        Form1.Trinket2Combo.Text = getItemNameFromId(GearIds(17))
                         getItemfromTextbox("Trinket2", Form1.Trinket2Combo.Text)
 
                         ' Gear, gems and enchants are filled in that order. An exception partway
                         ' through leaves the later dictionaries partly filled, and the only report
                         ' is "Failed to load gear info."
-                        CurrentGems.Add("Head", newset2(0))
-                        CurrentGems.Add("Neck", newset2(1))
-                        CurrentGems.Add("Shoulder", newset2(2))
-                        CurrentGems.Add("Back", newset2(3))
-                        CurrentGems.Add("Chest", newset2(4))
-                        CurrentGems.Add("Wrist", newset2(5))
-                        CurrentGems.Add("MainHand", newset2(6))
-                        CurrentGems.Add("OffHand", newset2(7))
-                        CurrentGems.Add("Relic", newset2(8))
-                        CurrentGems.Add("Hands", newset2(9))
-                        CurrentGems.Add("Waist", newset2(10))
-                        CurrentGems.Add("Legs", newset2(11))
-                        CurrentGems.Add("Feet", newset2(12))
-                        CurrentGems.Add("Finger1", newset2(13))
-                        CurrentGems.Add("Finger2", newset2(14))
-                        CurrentGems.Add("Trinket1", newset2(15))
-                        CurrentGems.Add("Trinket2", newset2(16))
+                        CurrentGems.Add("Head", GemIds(0))
+                        CurrentGems.Add("Neck", GemIds(1))
+                        CurrentGems.Add("Shoulder", GemIds(2))
+                        CurrentGems.Add("Back", GemIds(3))
+                        CurrentGems.Add("Chest", GemIds(4))
+                        CurrentGems.Add("Wrist", GemIds(5))
+                        CurrentGems.Add("MainHand", GemIds(6))
+                        CurrentGems.Add("OffHand", GemIds(7))
+                        CurrentGems.Add("Relic", GemIds(8))
+                        CurrentGems.Add("Hands", GemIds(9))
+                        CurrentGems.Add("Waist", GemIds(10))
+                        CurrentGems.Add("Legs", GemIds(11))
+                        CurrentGems.Add("Feet", GemIds(12))
+                        CurrentGems.Add("Finger1", GemIds(13))
+                        CurrentGems.Add("Finger2", GemIds(14))
+                        CurrentGems.Add("Trinket1", GemIds(15))
+                        CurrentGems.Add("Trinket2", GemIds(16))
 
                         ' Method 1 turns each saved enchant id into its full enchants.data record.
                         ' Method 0 on save reduces it back to the id, so CurrentEnchants always
                         ' holds whole records between a load and a save.
-                        CurrentEnchants.Add("Head", getEnchantInfo(newset3(0), 1))
-                        CurrentEnchants.Add("Neck", getEnchantInfo(newset3(1), 1))
-                        CurrentEnchants.Add("Shoulder", getEnchantInfo(newset3(2), 1))
-                        CurrentEnchants.Add("Back", getEnchantInfo(newset3(3), 1))
-                        CurrentEnchants.Add("Chest", getEnchantInfo(newset3(4), 1))
-                        CurrentEnchants.Add("Wrist", getEnchantInfo(newset3(5), 1))
-                        CurrentEnchants.Add("MainHand", getEnchantInfo(newset3(6), 1))
-                        CurrentEnchants.Add("OffHand", getEnchantInfo(newset3(7), 1))
-                        CurrentEnchants.Add("Relic", getEnchantInfo(newset3(8), 1))
-                        CurrentEnchants.Add("Hands", getEnchantInfo(newset3(9), 1))
-                        CurrentEnchants.Add("Waist", getEnchantInfo(newset3(10), 1))
-                        CurrentEnchants.Add("Legs", getEnchantInfo(newset3(11), 1))
-                        CurrentEnchants.Add("Feet", getEnchantInfo(newset3(12), 1))
-                        CurrentEnchants.Add("Finger1", getEnchantInfo(newset3(13), 1))
-                        CurrentEnchants.Add("Finger2", getEnchantInfo(newset3(14), 1))
-                        CurrentEnchants.Add("Trinket1", getEnchantInfo(newset3(15), 1))
-                        CurrentEnchants.Add("Trinket2", getEnchantInfo(newset3(16), 1))
+                        CurrentEnchants.Add("Head", getEnchantInfo(EnchantIds(0), 1))
+                        CurrentEnchants.Add("Neck", getEnchantInfo(EnchantIds(1), 1))
+                        CurrentEnchants.Add("Shoulder", getEnchantInfo(EnchantIds(2), 1))
+                        CurrentEnchants.Add("Back", getEnchantInfo(EnchantIds(3), 1))
+                        CurrentEnchants.Add("Chest", getEnchantInfo(EnchantIds(4), 1))
+                        CurrentEnchants.Add("Wrist", getEnchantInfo(EnchantIds(5), 1))
+                        CurrentEnchants.Add("MainHand", getEnchantInfo(EnchantIds(6), 1))
+                        CurrentEnchants.Add("OffHand", getEnchantInfo(EnchantIds(7), 1))
+                        CurrentEnchants.Add("Relic", getEnchantInfo(EnchantIds(8), 1))
+                        CurrentEnchants.Add("Hands", getEnchantInfo(EnchantIds(9), 1))
+                        CurrentEnchants.Add("Waist", getEnchantInfo(EnchantIds(10), 1))
+                        CurrentEnchants.Add("Legs", getEnchantInfo(EnchantIds(11), 1))
+                        CurrentEnchants.Add("Feet", getEnchantInfo(EnchantIds(12), 1))
+                        CurrentEnchants.Add("Finger1", getEnchantInfo(EnchantIds(13), 1))
+                        CurrentEnchants.Add("Finger2", getEnchantInfo(EnchantIds(14), 1))
+                        CurrentEnchants.Add("Trinket1", getEnchantInfo(EnchantIds(15), 1))
+                        CurrentEnchants.Add("Trinket2", getEnchantInfo(EnchantIds(16), 1))
                     End If
                     If UBound(CharSaveFile) > 4 Then
                         Dim x As Integer = 0
@@ -294,7 +294,7 @@ Module DataFiles
     End Sub
 
     Public Sub SaveCharacterData()
-        Dim temparts As String
+        Dim currentSetName As String
         Dim tempString As String
 
         'Retrieve our base properties.
@@ -438,16 +438,16 @@ Module DataFiles
 
         'Set fifth line to be the gear information
         'Set CurrentSet
-        temparts = ""
-        ' An empty set name is saved as "Default". temparts is kept because it is the key the gear
-        ' set loop below skips. Commas and periods are taken out of the name, as the set save
-        ' does, since the load splits on them.
+        currentSetName = ""
+        ' An empty set name is saved as "Default". currentSetName is kept because it is the key
+        ' the gear set loop below skips. Commas and periods are taken out of the name, as the set
+        ' save does, since the load splits on them.
         If Form1.SetCombo.Text = "" Then
-            temparts += "Default"
+            currentSetName += "Default"
         Else
-            temparts += Replace(Replace(Form1.SetCombo.Text, ",", ""), ".", "")
+            currentSetName += Replace(Replace(Form1.SetCombo.Text, ",", ""), ".", "")
         End If
-        tempString += temparts & ","
+        tempString += currentSetName & ","
 
         ' An empty slot name gives an empty id, so the field stays present and the load indices
         ' still hold. Separators are "," within a part and "." between the item, gem and enchant
@@ -511,7 +511,7 @@ Module DataFiles
 
         'Set remaining lines to be gear sets.
         For Each entry As DictionaryEntry In GearSetHash
-            If entry.Key <> temparts Then
+            If entry.Key <> currentSetName Then
                 If entry.Value <> "" Then
                     tempString += entry.Value & vbCrLf
                 End If
@@ -661,8 +661,6 @@ Module DataFiles
     End Sub
 
     Public Sub loadEnchantData()
-        Dim itemCount As Integer = 0
-
         Try
 
             'Load enchant database.

@@ -92,115 +92,115 @@ Partial Public Class Form1
             ' The Add calls below would fail on keys left over from the previous set, so all three
             ' tables are emptied first.
             CurrentGems.Clear()
-            currentGear.Clear()
+            CurrentGear.Clear()
             CurrentEnchants.Clear()
             'load text into appropriate boxes
 
-            Dim ItemComma() As String
-            Dim GearComma() As String
-            Dim GemComma() As String
-            Dim EnchantComma() As String
+            Dim SetSections() As String
+            Dim GearIds() As String
+            Dim GemIds() As String
+            Dim EnchantIds() As String
 
-            ItemComma = Split(CStr(GearSetHash(SetCombo.Text)), ".")
+            SetSections = Split(CStr(GearSetHash(SetCombo.Text)), ".")
             ' Field 0 holds the set name, so items are read from index 1 while gems and enchants
             ' start at 0.
-            GearComma = Split(ItemComma(0), ",")
-            GemComma = Split(ItemComma(1), ",")
-            EnchantComma = Split(ItemComma(2), ",")
+            GearIds = Split(SetSections(0), ",")
+            GemIds = Split(SetSections(1), ",")
+            EnchantIds = Split(SetSections(2), ",")
 
             'Load the strings for the main form
-            HeadCombo.Text = CStr(getItemNameFromId(GearComma(1)))
+            HeadCombo.Text = CStr(getItemNameFromId(GearIds(1)))
             ' Slot keys must match the keys used for gems and enchants, for example "Shoulder" for
             ' the shoulders box.
             getItemfromTextbox("Head", HeadCombo.Text)
 
-            NeckCombo.Text = CStr(getItemNameFromId(GearComma(2)))
+            NeckCombo.Text = CStr(getItemNameFromId(GearIds(2)))
             getItemfromTextbox("Neck", NeckCombo.Text)
 
-            ShouldersCombo.Text = CStr(getItemNameFromId(GearComma(3)))
+            ShouldersCombo.Text = CStr(getItemNameFromId(GearIds(3)))
             getItemfromTextbox("Shoulder", ShouldersCombo.Text)
 
-            BackCombo.Text = CStr(getItemNameFromId(GearComma(4)))
+            BackCombo.Text = CStr(getItemNameFromId(GearIds(4)))
             getItemfromTextbox("Back", BackCombo.Text)
 
-            ChestCombo.Text = CStr(getItemNameFromId(GearComma(5)))
+            ChestCombo.Text = CStr(getItemNameFromId(GearIds(5)))
             getItemfromTextbox("Chest", ChestCombo.Text)
 
-            WristCombo.Text = CStr(getItemNameFromId(GearComma(6)))
+            WristCombo.Text = CStr(getItemNameFromId(GearIds(6)))
             getItemfromTextbox("Wrist", WristCombo.Text)
 
-            MainHandCombo.Text = CStr(getItemNameFromId(GearComma(7)))
+            MainHandCombo.Text = CStr(getItemNameFromId(GearIds(7)))
             getItemfromTextbox("MainHand", MainHandCombo.Text)
 
-            OffHandCombo.Text = CStr(getItemNameFromId(GearComma(8)))
+            OffHandCombo.Text = CStr(getItemNameFromId(GearIds(8)))
             getItemfromTextbox("OffHand", OffHandCombo.Text)
 
-            RelicCombo.Text = CStr(getItemNameFromId(GearComma(9)))
+            RelicCombo.Text = CStr(getItemNameFromId(GearIds(9)))
             getItemfromTextbox("Relic", RelicCombo.Text)
 
-            HandsCombo.Text = CStr(getItemNameFromId(GearComma(10)))
+            HandsCombo.Text = CStr(getItemNameFromId(GearIds(10)))
             getItemfromTextbox("Hands", HandsCombo.Text)
 
-            WaistCombo.Text = CStr(getItemNameFromId(GearComma(11)))
+            WaistCombo.Text = CStr(getItemNameFromId(GearIds(11)))
             getItemfromTextbox("Waist", WaistCombo.Text)
 
-            LegsCombo.Text = CStr(getItemNameFromId(GearComma(12)))
+            LegsCombo.Text = CStr(getItemNameFromId(GearIds(12)))
             getItemfromTextbox("Legs", LegsCombo.Text)
 
-            FeetCombo.Text = CStr(getItemNameFromId(GearComma(13)))
+            FeetCombo.Text = CStr(getItemNameFromId(GearIds(13)))
             getItemfromTextbox("Feet", FeetCombo.Text)
 
-            Finger1Combo.Text = CStr(getItemNameFromId(GearComma(14)))
+            Finger1Combo.Text = CStr(getItemNameFromId(GearIds(14)))
             getItemfromTextbox("Finger1", Finger1Combo.Text)
 
-            Finger2Combo.Text = CStr(getItemNameFromId(GearComma(15)))
+            Finger2Combo.Text = CStr(getItemNameFromId(GearIds(15)))
             getItemfromTextbox("Finger2", Finger2Combo.Text)
 
-            Trinket1Combo.Text = CStr(getItemNameFromId(GearComma(16)))
+            Trinket1Combo.Text = CStr(getItemNameFromId(GearIds(16)))
             getItemfromTextbox("Trinket1", Trinket1Combo.Text)
 
-            Trinket2Combo.Text = CStr(getItemNameFromId(GearComma(17)))
+            Trinket2Combo.Text = CStr(getItemNameFromId(GearIds(17)))
             getItemfromTextbox("Trinket2", Trinket2Combo.Text)
 
             'these are hashtable items holding the selected gem IDs.
-            CurrentGems.Add("Head", GemComma(0))
-            CurrentGems.Add("Neck", GemComma(1))
-            CurrentGems.Add("Shoulder", GemComma(2))
-            CurrentGems.Add("Back", GemComma(3))
-            CurrentGems.Add("Chest", GemComma(4))
-            CurrentGems.Add("Wrist", GemComma(5))
-            CurrentGems.Add("MainHand", GemComma(6))
-            CurrentGems.Add("OffHand", GemComma(7))
-            CurrentGems.Add("Relic", GemComma(8))
+            CurrentGems.Add("Head", GemIds(0))
+            CurrentGems.Add("Neck", GemIds(1))
+            CurrentGems.Add("Shoulder", GemIds(2))
+            CurrentGems.Add("Back", GemIds(3))
+            CurrentGems.Add("Chest", GemIds(4))
+            CurrentGems.Add("Wrist", GemIds(5))
+            CurrentGems.Add("MainHand", GemIds(6))
+            CurrentGems.Add("OffHand", GemIds(7))
+            CurrentGems.Add("Relic", GemIds(8))
 
-            CurrentGems.Add("Hands", GemComma(9))
-            CurrentGems.Add("Waist", GemComma(10))
-            CurrentGems.Add("Legs", GemComma(11))
-            CurrentGems.Add("Feet", GemComma(12))
-            CurrentGems.Add("Finger1", GemComma(13))
-            CurrentGems.Add("Finger2", GemComma(14))
-            CurrentGems.Add("Trinket1", GemComma(15))
-            CurrentGems.Add("Trinket2", GemComma(16))
+            CurrentGems.Add("Hands", GemIds(9))
+            CurrentGems.Add("Waist", GemIds(10))
+            CurrentGems.Add("Legs", GemIds(11))
+            CurrentGems.Add("Feet", GemIds(12))
+            CurrentGems.Add("Finger1", GemIds(13))
+            CurrentGems.Add("Finger2", GemIds(14))
+            CurrentGems.Add("Trinket1", GemIds(15))
+            CurrentGems.Add("Trinket2", GemIds(16))
 
             'since these are items and not text, the enchant is looked up
             'from the enchant ID saved in the string.
-            CurrentEnchants.Add("Head", getEnchantInfo(EnchantComma(0), 1))
-            CurrentEnchants.Add("Neck", getEnchantInfo(EnchantComma(1), 1))
-            CurrentEnchants.Add("Shoulder", getEnchantInfo(EnchantComma(2), 1))
-            CurrentEnchants.Add("Back", getEnchantInfo(EnchantComma(3), 1))
-            CurrentEnchants.Add("Chest", getEnchantInfo(EnchantComma(4), 1))
-            CurrentEnchants.Add("Wrist", getEnchantInfo(EnchantComma(5), 1))
-            CurrentEnchants.Add("MainHand", getEnchantInfo(EnchantComma(6), 1))
-            CurrentEnchants.Add("OffHand", getEnchantInfo(EnchantComma(7), 1))
-            CurrentEnchants.Add("Relic", getEnchantInfo(EnchantComma(8), 1))
-            CurrentEnchants.Add("Hands", getEnchantInfo(EnchantComma(9), 1))
-            CurrentEnchants.Add("Waist", getEnchantInfo(EnchantComma(10), 1))
-            CurrentEnchants.Add("Legs", getEnchantInfo(EnchantComma(11), 1))
-            CurrentEnchants.Add("Feet", getEnchantInfo(EnchantComma(12), 1))
-            CurrentEnchants.Add("Finger1", getEnchantInfo(EnchantComma(13), 1))
-            CurrentEnchants.Add("Finger2", getEnchantInfo(EnchantComma(14), 1))
-            CurrentEnchants.Add("Trinket1", getEnchantInfo(EnchantComma(15), 1))
-            CurrentEnchants.Add("Trinket2", getEnchantInfo(EnchantComma(16), 1))
+            CurrentEnchants.Add("Head", getEnchantInfo(EnchantIds(0), 1))
+            CurrentEnchants.Add("Neck", getEnchantInfo(EnchantIds(1), 1))
+            CurrentEnchants.Add("Shoulder", getEnchantInfo(EnchantIds(2), 1))
+            CurrentEnchants.Add("Back", getEnchantInfo(EnchantIds(3), 1))
+            CurrentEnchants.Add("Chest", getEnchantInfo(EnchantIds(4), 1))
+            CurrentEnchants.Add("Wrist", getEnchantInfo(EnchantIds(5), 1))
+            CurrentEnchants.Add("MainHand", getEnchantInfo(EnchantIds(6), 1))
+            CurrentEnchants.Add("OffHand", getEnchantInfo(EnchantIds(7), 1))
+            CurrentEnchants.Add("Relic", getEnchantInfo(EnchantIds(8), 1))
+            CurrentEnchants.Add("Hands", getEnchantInfo(EnchantIds(9), 1))
+            CurrentEnchants.Add("Waist", getEnchantInfo(EnchantIds(10), 1))
+            CurrentEnchants.Add("Legs", getEnchantInfo(EnchantIds(11), 1))
+            CurrentEnchants.Add("Feet", getEnchantInfo(EnchantIds(12), 1))
+            CurrentEnchants.Add("Finger1", getEnchantInfo(EnchantIds(13), 1))
+            CurrentEnchants.Add("Finger2", getEnchantInfo(EnchantIds(14), 1))
+            CurrentEnchants.Add("Trinket1", getEnchantInfo(EnchantIds(15), 1))
+            CurrentEnchants.Add("Trinket2", getEnchantInfo(EnchantIds(16), 1))
 
             LoadDisable = False
             ' Clears damage from the previous run, as preRunTasks does before a model run.

@@ -93,23 +93,23 @@ Partial Public Class Form1
     Private Sub GemButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HeadGemButt.Click, NeckGemButt.Click, ShoulderGemButt.Click, BackGemButt.Click, ChestGemButt.Click, WristGemButt.Click, MainHandGemButt.Click, OffhandGemButt.Click, RelicGemButt.Click, HandsGemButt.Click, WaistGemButt.Click, LegsGemButt.Click, FeetGemButt.Click, Finger1GemButt.Click, Finger2GemButt.Click, Trinket1GemButt.Click, Trinket2GemButt.Click
         ' The button name tells GemSelector which slot it serves. The late-bound sender.name call
         ' needs Option Strict Off.
-        Dim gemwindow As String = sender.name.ToString
-        Dim opengemopt As New GemSelector
-        opengemopt.gemwindow = gemwindow
-        opengemopt.ShowDialog(Me)
-        opengemopt.Dispose()
+        Dim ButtonName As String = sender.name.ToString
+        Dim GemWindow As New GemSelector
+        GemWindow.gemwindow = ButtonName
+        GemWindow.ShowDialog(Me)
+        GemWindow.Dispose()
     End Sub
 
     Private Sub EnchantButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HeadEnchButt.Click, ShoulderEnchButt.Click, BackEnchButt.Click, ChestEnchButt.Click, WristEnchButt.Click, MainHandEnchButt.Click, OffHandEnchButt.Click, HandsEnchButt.Click, LegsEnchButt.Click, FeetEnchButt.Click, WaistEnchButt.Click
-        Dim Enchant As String
-        Dim temp1 As String = sender.name.ToString
+        Dim SlotName As String
+        Dim ButtonName As String = sender.name.ToString
         ' Strips the suffix to get the slot key, e.g. "HeadEnchButt" becomes "Head". Button names
         ' must follow this pattern to match CurrentGear keys.
-        Enchant = Replace(temp1, "EnchButt", "")
+        SlotName = Replace(ButtonName, "EnchButt", "")
         ' An empty gear entry means no item is equipped in that slot, so no enchant can be chosen.
-        If Variables.CurrentGear(Enchant) <> "" Then
+        If Variables.CurrentGear(SlotName) <> "" Then
             Dim EnchantWindow As New EnchantSelector
-            EnchantWindow.enchantWindow = temp1
+            EnchantWindow.enchantWindow = ButtonName
             EnchantWindow.ShowDialog(Me)
             EnchantWindow.Dispose()
 
@@ -119,12 +119,12 @@ Partial Public Class Form1
             If Variables.CurrentEnchants("Waist") = "1230012" Then
                 WaistGemButt.Show()
             Else
-                Dim temp2 As String() = Split(Variables.CurrentGear("Waist"), ";")
+                Dim WaistGearString As String() = Split(Variables.CurrentGear("Waist"), ";")
 
                 ' Fields 5 to 7 of the semicolon-separated Waist record decide visibility. The
                 ' button shows when any field is not "0" and any field is non-empty.
-                If UBound(temp2) > 0 Then
-                    If (temp2(5) <> "0" Or temp2(6) <> "0" Or temp2(7) <> "0") And (temp2(5) <> "" Or temp2(6) <> "" Or temp2(7) <> "") Then
+                If UBound(WaistGearString) > 0 Then
+                    If (WaistGearString(5) <> "0" Or WaistGearString(6) <> "0" Or WaistGearString(7) <> "0") And (WaistGearString(5) <> "" Or WaistGearString(6) <> "" Or WaistGearString(7) <> "") Then
                         WaistGemButt.Show()
                     Else
                         WaistGemButt.Hide()

@@ -155,13 +155,13 @@ Partial Public Class Form1
             End If
 
             Dim totalIntel As Integer
-            Dim critRatingPerPercent As Decimal
+            Dim ratingCritPercent As Decimal
             Dim critChance As Decimal
             Dim intelCritPercent As Decimal
-            Dim GoLvBVal As Integer = 0
+            Dim GoFTWVal As Integer = 0
             Dim FlametongueVal As Integer = 0
-            Dim TotemeOfWrathVal As Integer = 0
-            Dim GraceOfAirVal As Integer = 0
+            Dim TotemOfWrathVal As Integer = 0
+            Dim GoToWVal As Integer = 0
             Dim TotemCompareLevel As Integer
 
             '*********************************************************************
@@ -173,12 +173,12 @@ Partial Public Class Form1
                 If GoFTWCheckBox.Checked = True Then
                     ' These 2 points of crit match the 2.0 that the Flametongue and GoFTW checkbox
                     ' handlers add or remove.
-                    GoLvBVal = 2
-                Else : GoLvBVal = 0 : End If
+                    GoFTWVal = 2
+                Else : GoFTWVal = 0 : End If
             End If
 
             ' Totem of Wrath
-            TotemeOfWrathVal = 0 ' Default SP addition is 0
+            TotemOfWrathVal = 0 ' Default SP addition is 0
             If TotemofWrath.Checked Then
                 ' Levels below 80 use the level-70 totem entry. Level 80 and above use the
                 ' level-80 entry.
@@ -186,26 +186,25 @@ Partial Public Class Form1
                 If ShamanLevel.Text < 80 Then
                     TotemCompareLevel = 70
                 End If
-                TotemeOfWrathVal = Variables.TotemHash("TOW" & TotemCompareLevel)
+                TotemOfWrathVal = Variables.TotemHash("TOW" & TotemCompareLevel)
             End If
 
-            ' Grace of Air
-            GraceOfAirVal = 0
+            ' Glyph of Totem of Wrath
+            GoToWVal = 0
             If GoToWCheckBox.Checked = True Then
-                Dim TOWDiff As Integer
-                TOWDiff = 80
+                TotemCompareLevel = 80
                 If ShamanLevel.Text < 80 Then
-                    TOWDiff = 70
+                    TotemCompareLevel = 70
                 End If
                 If GoToWCheckBox.Checked Then
                     ' This adds 30% of the totem value. Storing it in an Integer rounds it, so 280
                     ' becomes 84.
-                    GraceOfAirVal = (CInt(Variables.TotemHash("TOW" & TOWDiff)) * 0.3)
+                    GoToWVal = (CInt(Variables.TotemHash("TOW" & TotemCompareLevel)) * 0.3)
                 End If
             End If
 
             ' SP, hit, haste
-            SpellPower.Text = (Variables.SPFromGear + FlametongueVal + TotemeOfWrathVal + GraceOfAirVal + AddSPVal)
+            SpellPower.Text = (Variables.SPFromGear + FlametongueVal + TotemOfWrathVal + GoToWVal + AddSPVal)
             HitRating.Text = (Variables.HitFromGear + AddHitVal)
             HasteRating.Text = (Variables.HasteFromGear + AddHasteVal)
 
@@ -218,14 +217,14 @@ Partial Public Class Form1
             totalIntel = intelForLvlRace(ShamanLevel.Text - 70)
             ' Element 0 of the level's crit ratings is the rating needed per 1% crit. Element 1 is
             ' the crit gained per point of intellect.
-            critRatingPerPercent = (Variables.CritFromGear + AddCritRateVal) / ratingsForShamanLvl(0)
+            ratingCritPercent = (Variables.CritFromGear + AddCritRateVal) / ratingsForShamanLvl(0)
             ' Intellect from gear and base is scaled by Ancestral Knowledge (1 + 2% per point)
             ' before it is converted to crit.
             intelCritPercent = (((Variables.IntFromGear + totalIntel) * timesAncKnowPercent) * ratingsForShamanLvl(1)) + 2.2
-            critChance = critRatingPerPercent + intelCritPercent
+            critChance = ratingCritPercent + intelCritPercent
             ' Only the rating and intellect part is rounded to 2 places. The flat additions after
             ' it are added unrounded.
-            CritPercent.Text = Math.Round(critChance, 2) + 5 + GoLvBVal + AddCritPercVal
+            CritPercent.Text = Math.Round(critChance, 2) + 5 + GoFTWVal + AddCritPercVal
 
         End If
     End Sub
@@ -276,13 +275,13 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub TotemofWrath_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TotemofWrath.CheckedChanged
         If ((ShamanLevel.Text <> "" And Variables.TotemHash("TOW70") <> "")) Then
-            Dim TOWDiff As Integer = 80
-            If ShamanLevel.Text < 80 Then TOWDiff = 70
+            Dim TotemCompareLevel As Integer = 80
+            If ShamanLevel.Text < 80 Then TotemCompareLevel = 70
             If TotemofWrath.Checked = True Then
-                SpellPower.Text = SpellPower.Text + CInt(Variables.TotemHash("TOW" & TOWDiff))
+                SpellPower.Text = SpellPower.Text + CInt(Variables.TotemHash("TOW" & TotemCompareLevel))
                 AddCritLabel.Text = AddCritLabel.Text + 3
             Else
-                SpellPower.Text = SpellPower.Text - CInt(Variables.TotemHash("TOW" & TOWDiff))
+                SpellPower.Text = SpellPower.Text - CInt(Variables.TotemHash("TOW" & TotemCompareLevel))
                 AddCritLabel.Text = AddCritLabel.Text - 3
             End If
         End If
@@ -352,18 +351,18 @@ Partial Public Class Form1
 
     Private Sub GoToWCheckBox_CheckChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GoToWCheckBox.CheckedChanged
         If ((ShamanLevel.Text <> "" And Variables.TotemHash("TOW70") <> "")) Then
-            Dim TOWDiff As Integer = 0
+            Dim TotemCompareLevel As Integer = 0
             If ShamanLevel.Text < 80 Then
-                TOWDiff = 70
+                TotemCompareLevel = 70
             Else
-                TOWDiff = 80
+                TotemCompareLevel = 80
             End If
             If GoToWCheckBox.Checked = True Then
                 ' This adds or removes 30% of the totem value for the level, the same amount
                 ' updateRatings adds.
-                SpellPower.Text = CInt(SpellPower.Text) + (CInt(Variables.TotemHash("TOW" & TOWDiff)) * 0.3)
+                SpellPower.Text = CInt(SpellPower.Text) + (CInt(Variables.TotemHash("TOW" & TotemCompareLevel)) * 0.3)
             Else
-                SpellPower.Text = CInt(SpellPower.Text) - (CInt(Variables.TotemHash("TOW" & TOWDiff)) * 0.3)
+                SpellPower.Text = CInt(SpellPower.Text) - (CInt(Variables.TotemHash("TOW" & TotemCompareLevel)) * 0.3)
             End If
             If CInt(SpellPower.Text) < 0 Then
                 SpellPower.Text = 0

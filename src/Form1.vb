@@ -165,28 +165,28 @@ Partial Public Class Form1
     Private Sub TenBoxWorker_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles TenBoxWorker.DoWork
         Dim worker As System.ComponentModel.BackgroundWorker = CType(sender, System.ComponentModel.BackgroundWorker)
 
-        Dim Cycle As Integer = 0
+        Dim RaisedDPS As Integer = 0
         StoredSpellDmg = StoredSpellDmg + 10
         doModelRun()
-        Cycle = parseTenResults()
+        RaisedDPS = parseTenResults()
         ' Empties the damage list so the next stat's run does not carry this run's entries.
         rawDamage.Clear()
         ' CInt throws if DPSforCycle does not hold a number.
-        StoredTenSPBox = Cycle - CInt(Me.DPSforCycle.Text)
+        StoredTenSPBox = RaisedDPS - CInt(Me.DPSforCycle.Text)
         StoredSpellDmg = StoredSpellDmg - 10
 
         StoredHitRate = StoredHitRate + 10
         doModelRun()
-        Cycle = parseTenResults()
+        RaisedDPS = parseTenResults()
         rawDamage.Clear()
-        StoredTenHitBox = Cycle - CInt(Me.DPSforCycle.Text)
+        StoredTenHitBox = RaisedDPS - CInt(Me.DPSforCycle.Text)
         StoredHitRate = StoredHitRate - 10
 
         StoredHasteRate = StoredHasteRate + 10
         doModelRun()
-        Cycle = parseTenResults()
+        RaisedDPS = parseTenResults()
         rawDamage.Clear()
-        StoredTenHasteBox = Cycle - CInt(Me.DPSforCycle.Text)
+        StoredTenHasteBox = RaisedDPS - CInt(Me.DPSforCycle.Text)
         StoredHasteRate = StoredHasteRate - 10
 
         ' Crit is stored as a percentage, so ten rating is converted using the first field of the
@@ -196,9 +196,9 @@ Partial Public Class Form1
         Dim perc As Decimal = (10 / CDec(line(0)))
         StoredCritPerc = StoredCritPerc + perc
         doModelRun()
-        Cycle = parseTenResults()
+        RaisedDPS = parseTenResults()
         rawDamage.Clear()
-        StoredTenCritBox = Cycle - CInt(Me.DPSforCycle.Text)
+        StoredTenCritBox = RaisedDPS - CInt(Me.DPSforCycle.Text)
         ' Subtracts the same perc that was added, so the stored crit returns to its starting
         ' value.
         StoredCritPerc = StoredCritPerc - perc
