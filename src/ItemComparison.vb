@@ -27,9 +27,8 @@ Public Class ItemComparison
             Dim CurrentDPS As Integer = parseTenResults()
             ' Emptied so that each candidate's run is read from index 0, as the loop below does.
             rawDamage.Clear()
-            Dim slotHash As New Hashtable
+            Dim slotHash As Hashtable = getHashTable()
             Dim CurrentItemInfo As DictionaryEntry
-            slotHash = getHashTable()
             For Each CurrentItemInfo In slotHash
                 Dim TempDPS As Integer
                 Dim diffDPS As Integer
@@ -59,7 +58,7 @@ Public Class ItemComparison
                     processGearInfo()
                     'first have to run model
                     Form1.updateRatings()
-                    MoveToStorageStats()
+                    moveToStorageStats()
                     doModelRun()
                     TempDPS = parseTenResults()
 
@@ -98,7 +97,7 @@ Public Class ItemComparison
             'have to do another serial process with the new items
             processGearInfo()
             Form1.updateRatings()
-            MoveToStorageStats()
+            moveToStorageStats()
 
             StartButton.Enabled = True
             SlotCombo.Enabled = True

@@ -1,5 +1,5 @@
 Public Class ItemEditor_Enchants
-    Private Sub ItemEditor_Gems_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub ItemEditor_Enchants_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         processComboBox()
     End Sub
 
@@ -94,7 +94,7 @@ Public Class ItemEditor_Enchants
     ''' This is the inverse of getSlotID. An unmapped id, such as 15 or 18, is returned unchanged.
     ''' </summary>
     Private Function getSlotName(ByVal id As String) As String
-        Dim slot As String = id.ToString
+        Dim slot As String = id
         Select Case id
             Case "1"
                 slot = "Head"

@@ -12,7 +12,7 @@ Public Class ItemEditor_Gear
         ' reloaded, fills nothing.
         If Not AllItemsArray_Name.ContainsKey(ItemComboBox.Text) Then Exit Sub
         Dim data As String() = Split(AllItemsArray_Name.Item(ItemComboBox.Text), ";")
-        SlotCombo.Text = getSlotName(data(0).ToString)
+        SlotCombo.Text = getSlotName(data(0))
         IDTextBox.Text = data(1)
         ArmorTextBox.Text = data(3)
         IntTextBox.Text = data(9)
@@ -24,19 +24,19 @@ Public Class ItemEditor_Gear
 
         ' A "0" and an empty field both mean no socket.
         If data(5) <> "0" And data(5) <> "" Then
-            Gem1Combo.Text = getGemColor(data(5).ToString)
+            Gem1Combo.Text = getGemColor(data(5))
         Else
             Gem1Combo.Text = ""
         End If
 
         If data(6) <> "0" And data(6) <> "" Then
-            Gem2Combo.Text = getGemColor(data(6).ToString)
+            Gem2Combo.Text = getGemColor(data(6))
         Else
             Gem2Combo.Text = ""
         End If
 
         If data(7) <> "0" And data(7) <> "" Then
-            Gem3Combo.Text = getGemColor(data(7).ToString)
+            Gem3Combo.Text = getGemColor(data(7))
         Else
             Gem3Combo.Text = ""
         End If

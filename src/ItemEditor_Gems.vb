@@ -9,24 +9,24 @@ Public Class ItemEditor_Gems
         ' Each record is one semicolon-separated line: 0 ID, 1 name, 2 colour code, 3 to 8 the
         ' stat fields in on-screen order. A record with fewer than nine fields throws here, and
         ' this handler has no Try.
-        Dim nText() As String = Split(GemHash_Name(GemComboBox.Text), ";")
-        IDTextBox.Text = nText(0)
-        ColorCombo.Text = getGemColor(nText(2))
-        SpDmgTextBox.Text = nText(3)
-        CritTextBox.Text = nText(4)
-        HitTextBox.Text = nText(5)
-        HasteTextBox.Text = nText(6)
-        IntTextBox.Text = nText(7)
-        StamTextBox.Text = nText(8)
+        Dim data() As String = Split(GemHash_Name(GemComboBox.Text), ";")
+        IDTextBox.Text = data(0)
+        ColorCombo.Text = getGemColor(data(2))
+        SpDmgTextBox.Text = data(3)
+        CritTextBox.Text = data(4)
+        HitTextBox.Text = data(5)
+        HasteTextBox.Text = data(6)
+        IntTextBox.Text = data(7)
+        StamTextBox.Text = data(8)
     End Sub
 
     Private Sub GemEditSaveButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GemEditSaveButton.Click
         Try
             ' Fields 9 and 10 are not editable here; they are copied from the stored record, so it
             ' must have at least eleven fields.
-            Dim old_Gem() As String = Split(GemHash_Name(GemComboBox.Text), ";")
+            Dim origData() As String = Split(GemHash_Name(GemComboBox.Text), ";")
             Dim GemColor As String = getGemId(ColorCombo.Text)
-            Dim x As String = IDTextBox.Text & ";" & _
+            Dim line As String = IDTextBox.Text & ";" & _
                 GemComboBox.Text & ";" & _
                 GemColor & ";" & _
                 SpDmgTextBox.Text & ";" & _
@@ -35,20 +35,20 @@ Public Class ItemEditor_Gems
                 HasteTextBox.Text & ";" & _
                 IntTextBox.Text & ";" & _
                 StamTextBox.Text & ";" & _
-                old_Gem(9) & ";" & _
-                old_Gem(10)
+                origData(9) & ";" & _
+                origData(10)
             ' Both tables hold the same line, so lookups by name and by ID stay in agreement.
-            GemHash_Name(GemComboBox.Text) = x
-            GemHash_Id(IDTextBox.Text) = x
+            GemHash_Name(GemComboBox.Text) = line
+            GemHash_Id(IDTextBox.Text) = line
 
 
             ' The whole file is rewritten from GemHash_Name alone, in that table's enumeration
             ' order.
-            Dim sw2 As New IO.StreamWriter("Data/gem.data", False)
-            For Each s In GemHash_Name
-                sw2.WriteLine(s.value)
+            Dim fileWriter As New IO.StreamWriter("Data/gem.data", False)
+            For Each activeItem In GemHash_Name
+                fileWriter.WriteLine(activeItem.value)
             Next
-            sw2.Close()
+            fileWriter.Close()
             MessageBox.Show("Gem saved")
         Catch ex As Exception
             MessageBox.Show("Error while saving:" & vbNewLine & ex.Message)
@@ -62,11 +62,11 @@ Public Class ItemEditor_Gems
 
 
             ' Removal happens in memory first, then the file is rebuilt from what remains.
-            Dim sw2 As New IO.StreamWriter("Data/gem.data", False)
-            For Each s In GemHash_Name
-                sw2.WriteLine(s.value)
+            Dim fileWriter As New IO.StreamWriter("Data/gem.data", False)
+            For Each activeItem In GemHash_Name
+                fileWriter.WriteLine(activeItem.value)
             Next
-            sw2.Close()
+            fileWriter.Close()
             MessageBox.Show("Gem deleted")
         Catch ex As Exception
             MessageBox.Show("Error while deleting:" & vbNewLine & ex.Message)
@@ -112,9 +112,9 @@ Public Class ItemEditor_Gems
 
     Private Sub processComboBox()
         GemComboBox.Items.Clear()
-        Dim t As DictionaryEntry
-        For Each t In GemHash_Name
-            GemComboBox.Items.Add(t.Key)
+        Dim activeItem As DictionaryEntry
+        For Each activeItem In GemHash_Name
+            GemComboBox.Items.Add(activeItem.Key)
         Next
         ' Empty text leaves nothing selected, so the fields stay blank until a gem is picked.
         GemComboBox.Sorted = True
