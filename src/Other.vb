@@ -284,8 +284,8 @@ Public Module Other
                 ' The overload roll succeeds when 1 to 100 is at or below the rank value: 33 gives
                 ' a 33% chance.
                 If TalentsHash("LightOver") <> 0 Then
-                    Dim DaRandomNumber As Integer = RandomNumber(1, 100)
-                    If DaRandomNumber <= CInt(TalentsHash("LightOver")) Then doChainLightning(MissPercent, 4, FightClock, ClearcastCharges, ClearcastState, EleOathBonus, CLArray(0), CLArray(1), UnrelentingStormBonus)
+                    Dim OverloadRoll As Integer = RandomNumber(1, 100)
+                    If OverloadRoll <= CInt(TalentsHash("LightOver")) Then doChainLightning(MissPercent, 4, FightClock, ClearcastCharges, ClearcastState, EleOathBonus, CLArray(0), CLArray(1), UnrelentingStormBonus)
                 End If
 
                 'HANDLE LIGHTNING BOLT CASTING'
@@ -293,8 +293,8 @@ Public Module Other
                 doLightningBolt(MissPercent, 0, FightClock, ClearcastCharges, ClearcastState, EleOathBonus, LBArray(0), LBArray(1), UnrelentingStormBonus)
                 FightClock += CurrentLB
                 If TalentsHash("LightOver") <> 0 Then
-                    Dim DaRandomNumber As Integer = RandomNumber(1, 100)
-                    If DaRandomNumber <= CInt(TalentsHash("LightOver")) Then doLightningBolt(MissPercent, 4, FightClock, ClearcastCharges, ClearcastState, EleOathBonus, LBArray(0), LBArray(1), UnrelentingStormBonus)
+                    Dim OverloadRoll As Integer = RandomNumber(1, 100)
+                    If OverloadRoll <= CInt(TalentsHash("LightOver")) Then doLightningBolt(MissPercent, 4, FightClock, ClearcastCharges, ClearcastState, EleOathBonus, LBArray(0), LBArray(1), UnrelentingStormBonus)
                 End If
             End If
             ' Flame Shock is instant, so it adds the instant latency instead of the cast latency.
@@ -365,12 +365,12 @@ Public Module Other
         End If
 
         'HANDLE ELEMENTAL OATH
-        Dim OathBurstChance As Decimal = 1
+        Dim OathBonus As Decimal = 1
         If TalentsHash("EleOath") <> "0" Then
             If TalentsHash("EleOath") = "3" Then
-                OathBurstChance = OathBurstChance + ((5 * StoredClearcastUp) / 100)
+                OathBonus = OathBonus + ((5 * StoredClearcastUp) / 100)
             ElseIf TalentsHash("EleOath") = "5" Then
-                OathBurstChance = OathBurstChance + ((10 * StoredClearcastUp) / 100)
+                OathBonus = OathBonus + ((10 * StoredClearcastUp) / 100)
             End If
         End If
 
@@ -434,10 +434,10 @@ Public Module Other
         Dim StateIsInstant As Byte = 0
 
         'DEFINE ALL THE THINGS'
-        Dim fsavgdamage As Integer = Spells.doFlameShockModel(FlArray(2), CritMult, HitFraction, OathBurstChance)
-        Dim lbavgdamage As Integer = Spells.doLavaBurstModel(LvBArray(2), CritMult, HitFraction, OathBurstChance)
-        Dim clavgdamage As Integer = Spells.doChainLightningModel(CLArray(2), CritMult, HitFraction, OathBurstChance, UnrelentingStormBonus)
-        Dim lblavgdamage As Integer = Spells.doLightningBoltModel(LBArray(2), CritMult, HitFraction, OathBurstChance, UnrelentingStormBonus)
+        Dim fsavgdamage As Integer = Spells.doFlameShockModel(FlArray(2), CritMult, HitFraction, OathBonus)
+        Dim lvbavgdamage As Integer = Spells.doLavaBurstModel(LvBArray(2), CritMult, HitFraction, OathBonus)
+        Dim clavgdamage As Integer = Spells.doChainLightningModel(CLArray(2), CritMult, HitFraction, OathBonus, UnrelentingStormBonus)
+        Dim lbavgdamage As Integer = Spells.doLightningBoltModel(LBArray(2), CritMult, HitFraction, OathBonus, UnrelentingStormBonus)
         Dim fsdotavgdamage As Integer = Spells.doFlameShockDoTModel(FlArray(3), StoredSpellDmg, CritMult)
 
         While FightClock <= FightLengthS
@@ -483,7 +483,7 @@ Public Module Other
                 FLCast = 1
                 StateIsInstant = 1
             ElseIf useFlameShock = 1 And (LastLavaBurst = 0 Or (LastLavaBurst + 8) <= FightClock) And (FightClock + CurLvB) < FightLengthS Then
-                damage(3) += lbavgdamage
+                damage(3) += lvbavgdamage
                 FightClock = FightClock + CurLvB
                 LastLavaBurst = FightClock
                 casts(3) += 1
@@ -493,7 +493,7 @@ Public Module Other
                 LastCLCast = FightClock
                 casts(1) += 1
             ElseIf (FightClock + CurLB) < FightLengthS Then
-                damage(0) += lblavgdamage
+                damage(0) += lbavgdamage
                 FightClock = FightClock + CurLB
                 casts(0) += 1
             End If

@@ -138,7 +138,7 @@ Public Class JobTests
         form.GoLCheckBox.Checked = True
         Assert.Equal(0.1D, StoredGoLvBCheck)
 
-        ' Without a level the Grace of Air box changes nothing, even with no spell power.
+        ' Without a level the Glyph of Totem of Wrath box changes nothing, even with no spell power.
         form.ShamanLevel.Text = ""
         form.SpellPower.Text = ""
         form.GoToWCheckBox.Checked = True
